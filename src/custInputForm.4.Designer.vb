@@ -1,0 +1,4 @@
+Partial Public Class custInputForm
+    Inherits System.Windows.Forms.Form
+
+End Class

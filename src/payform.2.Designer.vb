@@ -1,0 +1,44 @@
+Partial Class Payform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents namebox As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents catnamelabel As System.Windows.Forms.Label
+    Friend WithEvents catnumlabel As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents desbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents daybox As System.Windows.Forms.TextBox
+    Friend WithEvents banklabel As System.Windows.Forms.Label
+    Friend WithEvents bankbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents cqhbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents amtbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents taxbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents personbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents creatbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents helpbox As System.Windows.Forms.Label
+    Friend WithEvents mainpanel As System.Windows.Forms.Panel
+    Friend WithEvents banklist As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents okbut As System.Windows.Forms.Button
+    Friend WithEvents multbut As System.Windows.Forms.Button
+    Friend WithEvents catbut As System.Windows.Forms.Button
+    Friend WithEvents exitinbut As System.Windows.Forms.Button
+    Friend WithEvents topPanel As System.Windows.Forms.Panel
+    Friend WithEvents topbutpanel As System.Windows.Forms.Panel
+    Friend WithEvents texitbut As System.Windows.Forms.Button
+    Friend WithEvents Tminbut As System.Windows.Forms.Button
+    Friend WithEvents topLabel As System.Windows.Forms.Label
+    Friend WithEvents botPanel As System.Windows.Forms.Panel
+    Friend WithEvents helpBut As System.Windows.Forms.Button
+    Friend WithEvents topdatePanel As System.Windows.Forms.Panel
+    Friend WithEvents dateMdnbut As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,35 @@
+Imports System.Drawing.Font
+Imports C1.Win.C1Spell
+Partial Public Class pointForm
+    Inherits System.Windows.Forms.Form
+
+    Public colorbut(9) As Color
+    Dim tpaid(8) As Decimal
+    ''' <summary>
+    ''' VB bounds are upper indexes, so each line array holds eight boxes, 0 through 7.
+    ''' </summary>
+    Dim partbox(7) As TextBox
+    Dim desbox(7) As TextBox
+    Dim taxbox(7) As TextBox
+    Dim sellbox(7) As TextBox
+    Dim Qtybox(7) As TextBox
+    Dim hotbut(44) As Button
+    Dim sort As Integer = 1
+    Dim newInv As Integer = 0
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' Finally still runs base disposal if components.Dispose throws.
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,51 @@
+Partial Class pointForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents findBut As System.Windows.Forms.Button
+    Friend WithEvents AskDisCk As System.Windows.Forms.CheckBox
+    Friend WithEvents AskPriceCk As System.Windows.Forms.CheckBox
+    Friend WithEvents AskQutCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents stockpanel As System.Windows.Forms.Panel
+    Friend WithEvents PartsList As System.Windows.Forms.ListView
+    Friend WithEvents recnum As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Part As System.Windows.Forms.ColumnHeader
+    Friend WithEvents des As System.Windows.Forms.ColumnHeader
+    Friend WithEvents catalogue As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Price As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents retailLabel As System.Windows.Forms.Label
+    Friend WithEvents binLabel As System.Windows.Forms.Label
+    Friend WithEvents GroupLabel As System.Windows.Forms.Label
+    Friend WithEvents stocklabel As System.Windows.Forms.Label
+    Friend WithEvents PointListLabel As System.Windows.Forms.Label
+    Friend WithEvents DateLabel As System.Windows.Forms.Label
+    Friend WithEvents Label141 As System.Windows.Forms.Label
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents findbox As System.Windows.Forms.TextBox
+    Friend WithEvents PartupBut As System.Windows.Forms.Button
+    Friend WithEvents PartDnBut As System.Windows.Forms.Button
+    Friend WithEvents selectBut As System.Windows.Forms.Button
+    Friend WithEvents DCollateCk As System.Windows.Forms.CheckBox
+    Friend WithEvents findCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents PostBox As System.Windows.Forms.TextBox
+    Friend WithEvents Timerscroll As System.Windows.Forms.Timer
+    Friend WithEvents CustNameLabel As System.Windows.Forms.Label
+    Friend WithEvents paywizBut As System.Windows.Forms.Button
+    Friend WithEvents ArchiveBut As System.Windows.Forms.Button
+    Friend WithEvents printlastBut As System.Windows.Forms.Button
+    Friend WithEvents listInvBut As System.Windows.Forms.Button
+    Friend WithEvents staffPanel As System.Windows.Forms.Panel
+    Friend WithEvents salesCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents UserChangeBut As System.Windows.Forms.Button
+    Friend WithEvents saveUserBut As System.Windows.Forms.Button
+    Friend WithEvents StaffLabel As System.Windows.Forms.Label
+    Friend WithEvents staffCk As System.Windows.Forms.CheckBox
+End Class

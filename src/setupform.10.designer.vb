@@ -1,0 +1,4 @@
+Partial Class setupform
+    Inherits System.Windows.Forms.Form
+
+End Class
