@@ -20,10 +20,10 @@ Partial Public Class Payform
     End Sub
 
     Private Sub daybox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles daybox.Leave
-        If Val(daybox.Text) = 0 Then daybox.Text = Format(Day(Now), "#00")
-        If Val(daybox.Text) < 1 Or Val(daybox.Text) > 31 Then daybox.Text = Format(Day(Now), "#00")
+        If Val(daybox.Text) = 0 Then daybox.Text = Format(Microsoft.VisualBasic.Day(Now), "#00")
+        If Val(daybox.Text) < 1 Or Val(daybox.Text) > 31 Then daybox.Text = Format(Microsoft.VisualBasic.Day(Now), "#00")
         daybox.Text = Format(Val(daybox.Text), "#00")
-        If Val(daybox.Text) <> Day(Now) Then
+        If Val(daybox.Text) <> Microsoft.VisualBasic.Day(Now) Then
             daybox.BackColor = Color.Yellow
         Else
             daybox.BackColor = Color.White

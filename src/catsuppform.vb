@@ -112,12 +112,12 @@ Public Class catsuppform
       Me.listcats.BeginUpdate()
       H = -1
       For I = H + 1 To listcats.Items.Count - 1
-        If Left(Trim(Me.listcats.Items(I).Text) & Space(30), Len(keysfind)) = keysfind Then
+        If Microsoft.VisualBasic.Left(Trim(Me.listcats.Items(I).Text) & Space(30), Len(keysfind)) = keysfind Then
           H = I
           rest = I
           Exit For
         End If
-        If Left(UCase(Me.listcats.Items(I).SubItems(1).Text), Len(keysfind)) = keysfind Then
+        If Microsoft.VisualBasic.Left(UCase(Me.listcats.Items(I).SubItems(1).Text), Len(keysfind)) = keysfind Then
           H = I
           rest = I
           Exit For

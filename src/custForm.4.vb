@@ -488,7 +488,7 @@ searchagain:
 
             ' The typed text is zero-padded to five characters, so "42" matches "00042". Only the
             ' last five typed characters take part in the number match.
-            If Right("00000" & keysfind, 5) = custtemparay0(I).custnum0 Then
+            If Microsoft.VisualBasic.Right("00000" & keysfind, 5) = custtemparay0(I).custnum0 Then
                 custlistnum = I
                 repeat = 0
                 GoTo reslock

@@ -124,7 +124,7 @@ Bop:
             ' Digits are padded to five characters, so "42" matches customer number "00042". For
             ' each record the number is tested before the name prefix, and the first record
             ' matching either one wins.
-            If Right("00000" + keysfind, 5) = custtemparay0(I).custnum0 Then
+            If Microsoft.VisualBasic.Right("00000" + keysfind, 5) = custtemparay0(I).custnum0 Then
                 custlistnum = I
                 repeat = 0
                 Exit For
