@@ -45,7 +45,7 @@ Public Class PasswordForm
     Private Sub PasswordForm_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         PasswordBox.Select()
         If pinUnlocked = 1 Then Me.Hide()
-        loadone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        loadone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
         ' Only feature 12 with a real PIN offers the keep-unlocked box.
         unlockck.Visible = False
         PasswordBox.Select()

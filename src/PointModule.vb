@@ -848,7 +848,7 @@ Errors:
     ''' </summary>
     Public Sub loadhelp(ByVal helpfile As String)
 
-        Rub = CurDir() & "\help\" & helpfile
+        Rub = IO.Path.Combine(CurDir(), "help", helpfile)
 
         On Error GoTo HelpErr
         ' Starting a file name this way opens it with the program associated with its type.
@@ -874,7 +874,7 @@ HelpErr:
     ''' Same as loadhelp but starts a file beside the current directory in a normal window.
     ''' </summary>
     Public Sub loadprogram(ByVal program As String)
-        Rub = CurDir() & "\" & program
+        Rub = IO.Path.Combine(CurDir(), program)
 
         On Error GoTo ProgErr
 

@@ -225,10 +225,10 @@ Partial Public Class listForm
         Next
         t = c
         bookBox.Text = t
-        loadone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        loadone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
         ' Stored with a trailing space in this computer's own setup file.
         ivCompSetup0.ivprelist0 = t & " "
-        saveone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        saveone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
     End Sub
 

@@ -38,7 +38,7 @@ Partial Public Class pointForm
             ' which would count as a match. "JPG" is found at 6.
             If InStr("-GIF-JPG-JPEG-BMP-WMF-PNG-ICO", filnam) > 1 Then
                 PictureBox2.Visible = True
-                PictureBox2.ImageLocation = NetPath & "Pictures\" & Trim(parttemp0(plistnum).partpict0)
+                PictureBox2.ImageLocation = IO.Path.Combine(NetPath & "Pictures", Trim(parttemp0(plistnum).partpict0))
                 PictureBox2.Load()
             Else
                 PictureBox2.Visible = True

@@ -215,8 +215,8 @@ tryagain:
 
         On Error GoTo err1
         pathnew = Trim$(pathnew)
-        ' Makes sure the path ends in a backslash before file names are appended.
-        If Right$(pathnew, 1) <> "\" Then pathnew = pathnew & "\"
+        ' Makes sure the path ends in the platform's separator before file names are appended.
+        If Right$(pathnew, 1) <> IO.Path.DirectorySeparatorChar Then pathnew = pathnew & IO.Path.DirectorySeparatorChar
         Dim fi As System.IO.FileInfo
         ' A folder is accepted only if it holds catnames.fil. Otherwise control falls into err1.
         fi = New FileInfo(pathnew & "catnames.fil")
@@ -224,7 +224,7 @@ tryagain:
             NetPath = ""
         Else
             NetPath = pathnew
-            If Trim$(NetPath) = "" Then NetPath = CurDir() & "\"
+            If Trim$(NetPath) = "" Then NetPath = CurDir() & IO.Path.DirectorySeparatorChar
             Exit Sub
         End If
 err1:
@@ -239,7 +239,7 @@ err1:
 
         MsgBox("Network path has been set but not saved to the GarroNex Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.Question)
         ' After YES, the current directory is used instead.
-        NetPath = CurDir() & "\"
+        NetPath = CurDir() & IO.Path.DirectorySeparatorChar
     End Sub
 
 #End Region

@@ -7,7 +7,7 @@ Partial Public Class setupform
         ' read or save.
         On Error Resume Next
 
-        loadone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        loadone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
         ' Or does not short-circuit, so both sides are always evaluated. The Asc test catches a
         ' value whose first character is a null, which Trim does not remove.
@@ -23,7 +23,7 @@ Partial Public Class setupform
         End If
 
         ' Writes the corrected list back so the fallback is kept on disk.
-        saveone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        saveone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
         loadone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
 
