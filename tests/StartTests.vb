@@ -11,6 +11,6 @@ Public Class StartTests
                    Assert.True(File.Exists(Path.Combine(Till.DataFolder, "Curbot1.pos")))
                    Assert.True(File.Exists(Path.Combine(Till.DataFolder, "Curtop1.pos")))
                End Sub)
-        Assert.Equal({"Unlicensed! Contact Velravan Cynefen for more Info.: Point Of Sale is in Trial Mode with 30 days left."}, Ui.Messages)
+        Assert.Equal({"Unlicensed! Contact Velravan Cynefen for more Info.: Point Of Sale is in Trial Mode with 30 days left."}, Till.StartMessages)
     End Sub
 End Class

@@ -9,6 +9,7 @@ Imports Point.rwmod
 Public Module Till
     Public DataFolder As String
     Public Form As pointForm
+    Public StartMessages As String()
 
     Public Sub Start()
         If Form IsNot Nothing Then Return
@@ -17,6 +18,8 @@ Public Module Till
                    Form = Point.My.MyProject.Forms.pointForm
                    Form.Show()
                    Application.DoEvents()
+                   StartMessages = Ui.Messages.ToArray()
+                   Ui.Messages.Clear()
                End Sub)
     End Sub
 
