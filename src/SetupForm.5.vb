@@ -164,7 +164,7 @@ Startagain:
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
-        If doctype = 0 Then I = 0
+        If doctype = 0 Then I = 0 : pageNum = 0
         If doctype = 1 Then PrinttestWin(e) : pageNum = 0
         If doctype = 2 Then winInvoicePrint(e) : pageNum = 0
         If doctype = 14 Then daytakePrintA4(e)

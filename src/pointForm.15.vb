@@ -18,10 +18,10 @@ Partial Public Class pointForm
         End If
 
         ' A line counts as blank only when part number and name are empty and cost and sell are
-        ' zero. The search starts at the current line and stops at index 80.
+        ' zero. The search starts at the current line and stops at index 79, the last line.
         If Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or Trim(posBot0.posItem0(botrecnum).partname0) <> "" Or Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or Val(posBot0.posItem0(botrecnum).Sell0) <> 0 Then
 nextline:
-            If botrecnum < 80 Then
+            If botrecnum < 79 Then
                 botrecnum = botrecnum + 1
             Else
                 MsgBox("BW did not find a blank line on this Invoice or Invoice full")
@@ -357,7 +357,7 @@ nexta:
         DisNCk.Checked = False
 ' Each note line goes on the next blank line after the item.
 findEnd:
-        If botrecnum < 80 Then
+        If botrecnum < 79 Then
             botrecnum = botrecnum + 1
         Else
             ' When no blank line is left, the invoice is retotalled and any pending note lines are

@@ -203,6 +203,7 @@ Partial Public Class pointForm
         rwmod.LOADFile("catnames.fil", 150, 2, catln)
         rwmod.LOADFile("UserName.fil", 0, 4, Userln)
 
+        salesCombo.Items.Clear()
         For I = 1 To 50
             salesCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
         Next I

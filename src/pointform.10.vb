@@ -114,7 +114,7 @@ Partial Public Class pointForm
         If tendedtot = 0 Then Exit Sub
         If Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or Trim(posBot0.posItem0(botrecnum).partname0) <> "" Or Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or Val(posBot0.posItem0(botrecnum).Sell0) <> 0 Then
             Do
-                If botrecnum < 80 Then 'find blank line or last line in table
+                If botrecnum < 79 Then 'find blank line or last line in table
                     botrecnum = botrecnum + 1
                 Else
                     MsgBox("BW did not find a blank line on this Invoice or Invoice full" & vbCr & "Part Payment Note Will not be placed on Invoice!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Part Payment")
@@ -151,9 +151,9 @@ Partial Public Class pointForm
         posBot0.posItem0(botrecnum).Trade0 = "0".PadRight(10)
         posBot0.posItem0(botrecnum).Wholesale0 = "0".PadRight(10)
         posBot0.posItem0(botrecnum).TaxBeforMarkup0 = AllSetup0.TaxBeforMarkup0  'get Tax before MArk up from setups
-        ' Leaves botrecnum on the next blank line, or on 80 when there is none, ready for the next
+        ' Leaves botrecnum on the next blank line, or on 79 when there is none, ready for the next
         ' entry.
-        Do While Not (botrecnum >= 80) 'find blank line or last line in table
+        Do While Not (botrecnum >= 79) 'find blank line or last line in table
             botrecnum = botrecnum + 1
             If Not (Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or Trim(posBot0.posItem0(botrecnum).partname0) <> "" Or Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or Val(posBot0.posItem0(botrecnum).Sell0) <> 0) Then
                 fillboxs()
@@ -167,7 +167,7 @@ Partial Public Class pointForm
         ' Same blank-line search as in PartPaidLineSet.
         If Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or Trim(posBot0.posItem0(botrecnum).partname0) <> "" Or Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or Val(posBot0.posItem0(botrecnum).Sell0) <> 0 Then
             Do
-                If botrecnum < 80 Then 'find blank line or last line in table
+                If botrecnum < 79 Then 'find blank line or last line in table
                     botrecnum = botrecnum + 1
                 Else
                     MsgBox("BW did not find a blank line on this Invoice or Invoice full" & vbCr & "Please select a blank line", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Retotal Invoice")
@@ -218,7 +218,7 @@ Partial Public Class pointForm
             posBot0.posItem0(botrecnum).Trade0 = sell.ToString.PadRight(10)
             posBot0.posItem0(botrecnum).Wholesale0 = sell.ToString.PadRight(10)
             posBot0.posItem0(botrecnum).TaxBeforMarkup0 = AllSetup0.TaxBeforMarkup0  'get Tax before MArk up from setups
-            Do While Not (botrecnum >= 80) 'find blank line or last line in table
+            Do While Not (botrecnum >= 79) 'find blank line or last line in table
                 botrecnum = botrecnum + 1
                 If Not (Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or Trim(posBot0.posItem0(botrecnum).partname0) <> "" Or Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or Val(posBot0.posItem0(botrecnum).Sell0) <> 0) Then
                     fillboxs()
@@ -258,7 +258,7 @@ Partial Public Class pointForm
         ' Same blank-line search as in PartPaidLineSet.
         If Trim(posBot0.posItem0(botrecnum).partnum0) <> "" Or Trim(posBot0.posItem0(botrecnum).partname0) <> "" Or Val(posBot0.posItem0(botrecnum).cost0) <> 0 Or Val(posBot0.posItem0(botrecnum).Sell0) <> 0 Then
             Do
-                If botrecnum < 80 Then 'find blank line or last line in table
+                If botrecnum < 79 Then 'find blank line or last line in table
                     botrecnum = botrecnum + 1
                 Else
                     MsgBox("BW did not find a blank line on this Invoice or Invoice full" & vbCr & "Please select a blank line", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Retotal Invoice")
@@ -360,7 +360,7 @@ Partial Public Class pointForm
         posBot0.posItem0(botrecnum).Wholesale0 = sell.ToString.PadRight(10)
         posBot0.posItem0(botrecnum).TaxBeforMarkup0 = AllSetup0.TaxBeforMarkup0  'get Tax before MArk up from setups
         Do
-            If botrecnum < 80 Then 'find blank line or last line in table
+            If botrecnum < 79 Then 'find blank line or last line in table
                 botrecnum = botrecnum + 1
             Else
                 fillboxs()
