@@ -135,7 +135,7 @@ err_:
             salefileRec0.salesmonth0(monthin).partSoldEx0 = Val(salefileRec0.salesmonth0(monthin).partSoldEx0) - partsoldEx
         End If
 
-        FilePut(1, salefileRec0.salesmonth0, Val(invLinedata0.recordNum0))
+        FilePut(1, salefileRec0.salesmonth0, CLng(Val(invLinedata0.recordNum0)))
         FileClose(1)
 
         '' stock*********************
@@ -159,7 +159,7 @@ err_:
             p.Stock0 = (Val(p.Stock0) + partsoldQty).ToString
         End If
 
-        FilePut(1, p, Val(invLinedata0.recordNum0))
+        FilePut(1, p, CLng(Val(invLinedata0.recordNum0)))
         FileClose(1)
 
         Exit Sub

@@ -44,7 +44,9 @@ Public Module Till
         Next
         pinSetup0.user0 = "01"
         saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
-        posCompSetup0.ivprefix0 = "A"
+        posCompSetup0.ivprefix0 = "A" : posCompSetup0.PartFileName0 = "Stock"
+        AddPart(1, "BOLT10", "Bolt 10mm", "1.10", "100")
+        AddPart(2, "NUT10", "Nut 10mm", "0.55", "50")
         saveone("posSetup.fil", 0, 1, 17, posCompSetupln)
         saveone("posSetup1.fil", 0, 1, 17, posCompSetupln)
         ivCompSetup0.ivprefix0 = "A"
@@ -54,5 +56,16 @@ Public Module Till
         saveone("ANamedata.bw1", 0, 1, 10, custln)
         custrec0.name0 = "Smith Hardware" : custrec0.custnum0 = "2"
         saveone("ANamedata.bw1", 0, 2, 10, custln)
+    End Sub
+
+    ''' <summary>A stock part in Stock.Pbf, priced with tax at 10% at every level.</summary>
+    Public Sub AddPart(ByVal record As Integer, ByVal number As String, ByVal name As String, ByVal price As String, ByVal stock As String)
+        File.WriteAllText(NetPath & "blank.rec", Space(416))
+        loadone("blank.rec", 0, 1, 1, 416)
+        File.Delete(NetPath & "blank.rec")
+        partrec0.recordNum0 = CStr(record) : partrec0.partnum0 = number : partrec0.partname0 = name
+        partrec0.tax0 = "10" : partrec0.cost0 = "0.50" : partrec0.Stock0 = stock
+        partrec0.Retail0 = price : partrec0.wholeSale0 = price : partrec0.Bulk0 = price : partrec0.Trade0 = price
+        saveone("Stock.Pbf", 0, record, 1, 416)
     End Sub
 End Module

@@ -46,9 +46,11 @@ Public Module Ui
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Presses a key on a control through its own OnKeyDown.</summary>
+    ''' <summary>Presses a key on a control through its own OnKeyDown and OnKeyUp.</summary>
     Public Sub Key(ByVal target As Control, ByVal keyData As Keys)
-        target.GetType().GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New KeyEventArgs(keyData)})
+        For Each name As String In {"OnKeyDown", "OnKeyUp"}
+            target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New KeyEventArgs(keyData)})
+        Next
         Application.DoEvents()
     End Sub
 
