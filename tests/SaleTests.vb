@@ -5,8 +5,11 @@ Public Class SaleTests
     <Fact>
     Public Sub ScanningAPartSellsItAndAdjustsStock()
         Till.Start()
+        Ui.Messages.Clear()
         Ui.Run(Sub()
                    Dim f = Till.Form
+                   loadone("Stock.Pbf", 0, 1, 1, 416)
+                   Dim before = CInt(Val(partrec0.Stock0))
                    f.scanBox.Text = "BOLT10"
                    Ui.Key(f.scanBox, Keys.T)
                    Ui.Key(f.scanBox, Keys.Return)
@@ -14,11 +17,59 @@ Public Class SaleTests
                    Assert.Equal("BOLT10", Trim(f.partBox1.Text))
                    Assert.Equal(1.1, Val(PosTop0.total0))
                    loadone("Stock.Pbf", 0, 1, 1, 416)
-                   Assert.Equal(99, CInt(Val(partrec0.Stock0)))
+                   Assert.Equal(before - 1, CInt(Val(partrec0.Stock0)))
                    Assert.True(File.Exists(Path.Combine(Till.DataFolder, "Stock" & taxyear & ".Pbs")))
                    loadone("Curbot1.pos", 1, 1, 27, posbotln)
                    Assert.Equal("BOLT10", Trim(posBot0.posItem0(0).partnum0))
+                   Assert.Empty(Ui.Messages)
+                   Ui.Click(f.AbortBut)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PayingCashSavesTheSaleAndShowsTheChange()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   f.scanBox.Text = "BOLT10"
+                   Ui.Key(f.scanBox, Keys.T)
+                   Ui.Key(f.scanBox, Keys.Return)
+                   Ui.Dialogs.Enqueue(Sub(u As Form)
+                                          Dim pad = CType(u, utilform)
+                                          pad.TextBox.Text = "5.00"
+                                          Ui.Click(pad.okBut)
+                                      End Sub)
+                   Ui.Click(f.PayCashBut)
+                   Assert.Equal("$3.90", f.changeLabel.Text)
+                   Assert.Equal(0, Val(PosTop0.total0))
+                   Dim month = datemonth0 & "-" & Mid(dateyear0, 3, 2)
+                   Assert.True(File.Exists(Path.Combine(Till.DataFolder, month & "-top1.arc")))
+                   Assert.True(File.Exists(Path.Combine(Till.DataFolder, datemonth0 & "-" & dateyear0 & ".led")))
+                   Assert.True(File.Exists(Path.Combine(Till.DataFolder, "DayTake1.pos")))
                End Sub)
         Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub AbortingASaleReversesStockAndClearsTheScreen()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   f.scanBox.Text = "NUT10"
+                   Ui.Key(f.scanBox, Keys.T)
+                   Ui.Key(f.scanBox, Keys.Return)
+                   loadone("Stock.Pbf", 0, 2, 1, 416)
+                   Dim sold = CInt(Val(partrec0.Stock0))
+                   PosTop0.loadedInv0 = "0"
+                   Ui.Answers.Enqueue(DialogResult.Yes)
+                   Ui.Click(f.AbortBut)
+                   loadone("Stock.Pbf", 0, 2, 1, 416)
+                   Assert.Equal(sold + 1, CInt(Val(partrec0.Stock0)))
+                   Assert.Equal(0, Val(PosTop0.total0))
+                   Assert.Equal("", Trim(f.partBox1.Text))
+               End Sub)
+        Assert.Equal({"Abort Sale: Do You wish to Abort this Invoice?"}, Ui.Messages)
     End Sub
 End Class

@@ -45,6 +45,7 @@ Public Module Till
         pinSetup0.user0 = "01"
         saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
         posCompSetup0.ivprefix0 = "A" : posCompSetup0.PartFileName0 = "Stock"
+        posCompSetup0.KeepArchives0 = "1" : posCompSetup0.logByInv0 = "1"
         AddPart(1, "BOLT10", "Bolt 10mm", "1.10", "100")
         AddPart(2, "NUT10", "Nut 10mm", "0.55", "50")
         saveone("posSetup.fil", 0, 1, 17, posCompSetupln)
