@@ -52,6 +52,35 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub HoldingASaleAndRecallingItBringsItsLinesBack()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   f.scanBox.Text = "NUT10"
+                   Ui.Key(f.scanBox, Keys.T)
+                   Ui.Key(f.scanBox, Keys.Return)
+                   PosTop0.Name0 = "Mrs Jones"
+                   Dim held As String() = Nothing
+                   Ui.Dialogs.Enqueue(Sub(hold As Form)
+                                          Dim list = CType(hold, Holdform).FileListBox1
+                                          held = list.Items.Cast(Of String)().ToArray()
+                                          Assert.Equal(0, Val(PosTop0.total0))
+                                          Ui.Click(CType(hold, Holdform).LoadBut)
+                                      End Sub)
+                   Ui.Click(f.onholdbut)
+                   Assert.Single(held)
+                   Assert.EndsWith("Mrs Jones .H01", held(0))
+                   Assert.Equal("NUT10", Trim(posBot0.posItem0(0).partnum0))
+                   Assert.Equal(0.55, Val(PosTop0.total0))
+                   Assert.Equal(50, f.salesCombo.Items.Count)
+                   Assert.Empty(Directory.GetFiles(Till.DataFolder, "*.H01"))
+                   Assert.Empty(Ui.Messages)
+                   Ui.Click(f.AbortBut)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()
