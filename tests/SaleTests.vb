@@ -81,6 +81,33 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub HotKeysAreEditedSavedAndSellTheirPart()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   Ui.Dialogs.Enqueue(Sub(edit As Form)
+                                          Dim keyEdit = CType(edit, HotKeyEditForm)
+                                          keyEdit.captionBox.Text = "bolts"
+                                          keyEdit.scanCk.Checked = True
+                                          keyEdit.TextBox2.Text = "BOLT10"
+                                          Ui.Click(keyEdit.okbut)
+                                      End Sub)
+                   Ui.Mouse(f.b1, MouseButtons.Right)
+                   Assert.Equal("Bolts", f.b1.Text)
+                   Loadhotkeys("hotkeys.fil", 0, hotln)
+                   Assert.Equal("BOLT10", Trim(hotkey0(1).finddata0))
+                   Ui.Click(f.m2)
+                   Assert.Equal("41", f.b1.Text)
+                   Ui.Click(f.m1)
+                   Ui.Mouse(f.b1, MouseButtons.Left)
+                   Assert.Equal("BOLT10", Trim(posBot0.posItem0(0).partnum0))
+                   Assert.Empty(Ui.Messages)
+                   Ui.Click(f.AbortBut)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()

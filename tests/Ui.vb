@@ -54,6 +54,12 @@ Public Module Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Presses a mouse button on a control through its own OnMouseDown.</summary>
+    Public Sub Mouse(ByVal target As Control, ByVal button As MouseButtons)
+        target.GetType().GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New MouseEventArgs(button, 1, 5, 5, 0)})
+        Application.DoEvents()
+    End Sub
+
     Private Sub Loop_()
         Dim watch As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler watch.Tick, AddressOf AnswerModal
