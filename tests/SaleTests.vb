@@ -108,6 +108,28 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub FindingInTheStockListSortsAndSellsTheChosenPart()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   Ui.Click(f.findBut)
+                   Assert.Equal(3, f.PartsList.VirtualListSize)
+                   Assert.Equal("AXLE5", Trim(parttemp0(1).partnum0))
+                   Ui.Raise(f.PartsList, "OnColumnClick", New ColumnClickEventArgs(2))
+                   Assert.Equal("BOLT10", Trim(parttemp0(1).partnum0))
+                   Ui.Raise(f.PartsList, "OnColumnClick", New ColumnClickEventArgs(1))
+                   f.findbox.Text = "nut"
+                   Ui.Click(f.findCk)
+                   Assert.Equal(1, f.PartsList.VirtualListSize)
+                   Ui.Click(f.selectBut)
+                   Assert.Equal("NUT10", Trim(posBot0.posItem0(0).partnum0))
+                   Assert.Empty(Ui.Messages)
+                   Ui.Click(f.AbortBut)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()

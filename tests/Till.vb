@@ -48,6 +48,8 @@ Public Module Till
         posCompSetup0.KeepArchives0 = "1" : posCompSetup0.logByInv0 = "1"
         AddPart(1, "BOLT10", "Bolt 10mm", "1.10", "100")
         AddPart(2, "NUT10", "Nut 10mm", "0.55", "50")
+        AddPart(3, "AXLE5", "Zinc axle 5mm", "2.20", "10")
+        posCompSetup0.findpartnum0 = "1" : posCompSetup0.findpartdes0 = "1"
         saveone("posSetup.fil", 0, 1, 17, posCompSetupln)
         saveone("posSetup1.fil", 0, 1, 17, posCompSetupln)
         ivCompSetup0.ivprefix0 = "A"

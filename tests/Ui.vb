@@ -60,6 +60,12 @@ Public Module Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Raises a control's event through its own On... method, e.g. OnColumnClick.</summary>
+    Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {args})
+        Application.DoEvents()
+    End Sub
+
     Private Sub Loop_()
         Dim watch As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler watch.Tick, AddressOf AnswerModal
