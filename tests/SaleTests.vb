@@ -130,6 +130,29 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub ChoosingAnotherStockFileLoadsItsParts()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   Till.AddPart(1, "SAW1", "Hand saw", "25.00", "3", "Tools.Pbf")
+                   Ui.Click(f.stockfilebut)
+                   Assert.Equal({"Stock.Pbf", "Tools.Pbf"}, f.FileListBox.Items.Cast(Of String)())
+                   f.FileListBox.SelectedIndex = 1
+                   Ui.Key(f.FileListBox, Keys.Enter)
+                   Assert.Equal("Tools", f.filebox.Text)
+                   Assert.Equal("SAW1", Trim(parttemp0(1).partnum0))
+                   loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
+                   Assert.Equal("Tools", Trim(posCompSetup0.PartFileName0))
+                   Ui.Click(f.stockfilebut)
+                   f.FileListBox.SelectedIndex = 0
+                   Ui.Key(f.FileListBox, Keys.Enter)
+                   Assert.Equal("Stock", f.filebox.Text)
+               End Sub)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()

@@ -62,13 +62,13 @@ Public Module Till
     End Sub
 
     ''' <summary>A stock part in Stock.Pbf, priced with tax at 10% at every level.</summary>
-    Public Sub AddPart(ByVal record As Integer, ByVal number As String, ByVal name As String, ByVal price As String, ByVal stock As String)
+    Public Sub AddPart(ByVal record As Integer, ByVal number As String, ByVal name As String, ByVal price As String, ByVal stock As String, Optional ByVal stockFile As String = "Stock.Pbf")
         File.WriteAllText(NetPath & "blank.rec", Space(416))
         loadone("blank.rec", 0, 1, 1, 416)
         File.Delete(NetPath & "blank.rec")
         partrec0.recordNum0 = CStr(record) : partrec0.partnum0 = number : partrec0.partname0 = name
         partrec0.tax0 = "10" : partrec0.cost0 = "0.50" : partrec0.Stock0 = stock
         partrec0.Retail0 = price : partrec0.wholeSale0 = price : partrec0.Bulk0 = price : partrec0.Trade0 = price
-        saveone("Stock.Pbf", 0, record, 1, 416)
+        saveone(stockFile, 0, record, 1, 416)
     End Sub
 End Module
