@@ -406,6 +406,8 @@ Partial Public Class custForm
         Me.Cursor = Cursors.Default
         CUSTNEW = 0
         custInputForm.ShowDialog()
+        ' The list is refilled so it shows the change (custInputForm cleared custendi).
+        custForm_VisibleChanged(0, Nothing)
         Me.BringToFront()
     End Sub
 

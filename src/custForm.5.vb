@@ -120,9 +120,10 @@ Partial Public Class custForm
 
         If CUSTfindList = 1 Then custtempendi = 0 : toplabel.Text = "CUSTOMER FIND MODE" : exitbut.Text = "E&xit Find" : exitbut.BackColor = Color.Coral
         If CUSTfindList = 1 Then
-            ' Entry 1 is skipped by every search and appears only in the full list (mode 0).
+            ' Entry 1 of the file is skipped by every search and appears only in the full list
+            ' (mode 0); a List Find (subfind 1) searches its current results from their first entry.
             ' Selectbut_Click treats record 1 apart, showing no balances for it.
-            For I = 2 To custend
+            For I = 2 - subfind To custend
                 ' Each character of FindLett is an accepted first letter, so "ABC" keeps names
                 ' starting with A, B or C.
                 If InStr(FindLett, UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then
@@ -134,7 +135,7 @@ Partial Public Class custForm
 
         If CUSTfindList = 2 Then custtempendi = 0 : toplabel.Text = "FIND MODE" : exitbut.Text = "E&xit Find" : exitbut.BackColor = Color.OrangeRed
         If CUSTfindList = 2 Then
-            For I = 2 To custend
+            For I = 2 - subfind To custend
                 If Trim(findaray0(I).name0) <> "" Then
                     If InStr(UCase(GetDataStringf(I)), FindText) > 0 Then custtempendi = custtempendi + 1 : custtemparay0(custtempendi) = findaray0(I)
                 End If
@@ -144,7 +145,7 @@ Partial Public Class custForm
 
         If CUSTfindList = 3 Then custtempendi = 0 : toplabel.Text = "FIND MODE" : exitbut.Text = "E&xit Find" : exitbut.BackColor = Color.Coral
         If CUSTfindList = 3 Then
-            For I = 2 To custend
+            For I = 2 - subfind To custend
                 If InStr(FindLett, UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then custtempendi = custtempendi + 1 : custtemparay0(custtempendi) = findaray0(I)
             Next
         End If

@@ -283,21 +283,11 @@ Partial Public Class custInputForm
             ' The record number is stored zero-padded to five digits, for example 42 becomes
             ' "00042".
             custrec0.custnum0 = Trim$(Format$(custrecnum, "00000"))
-            ' Type "0" records go to the A files. Every other type goes to the s files. Both use
-            ' the same record number for data, memo and notes.
-            If custrec0.ActType0 = "0" Then
-
-                saveone("ANamedata.bw1", 0, custrecnum, 10, custln)
-                saveone("ANameMemo.bw1", 0, custrecnum, 11, 256)
-                saveone("ANameNote.bw1", 0, custrecnum, 12, 2000)
-
-            Else
-
-                saveone("sNamedata.bw1", 0, custrecnum, 10, custln)
-                saveone("sNameMemo.bw1", 0, custrecnum, 11, 256)
-                saveone("sNameNote.bw1", 0, custrecnum, 12, 2000)
-
-            End If
+            ' Customers and suppliers alike go to the A files, where the list reads them, with the
+            ' same record number for data, memo and notes.
+            saveone("ANamedata.bw1", 0, custrecnum, 10, custln)
+            saveone("ANameMemo.bw1", 0, custrecnum, 11, 256)
+            saveone("ANameNote.bw1", 0, custrecnum, 12, 2000)
 
 
             ' The form hides only when the OK button is the caller. Any other caller saves and
@@ -318,9 +308,6 @@ Partial Public Class custInputForm
 
 
     Private Sub exitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exitbut.Click
-        ' The account type is read before ClearcustRecord runs, so the file is chosen from the
-        ' type the form opened with.
-        Dim [ctype] As Integer = Val(custrec0.ActType0)
         If CUSTNEW = 1 Then
             If MsgBox("You are about to delete this NEW Contact" + vbCr + "Press Yes to delete record", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = vbNo Then Exit Sub
             custrec0.locktag0 = "0"
@@ -333,11 +320,7 @@ Partial Public Class custInputForm
         ' okbut_Click, so custrec0 still holds the loaded values, and only the lock tag becomes
         ' "0".
         custaray0(custrecnum) = custrec0
-        If [ctype] = 0 Then
-            saveone("ANamedata.bw1", 0, custrecnum, 10, custln)
-        Else
-            saveone("sNamedata.bw1", 0, custrecnum, 10, custln)
-        End If
+        saveone("ANamedata.bw1", 0, custrecnum, 10, custln)
         exitsub()
 
     End Sub

@@ -64,6 +64,8 @@ Public Module Ui
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
+        ' A form the program shows again (its default instance) is answered again.
+        handled.RemoveWhere(Function(f) Not f.Visible)
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not open.Modal OrElse Not open.Visible OrElse handled.Contains(open) Then Continue For
             handled.Add(open)
