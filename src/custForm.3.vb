@@ -406,7 +406,9 @@ Partial Public Class custForm
         Me.Cursor = Cursors.Default
         CUSTNEW = 0
         custInputForm.ShowDialog()
-        ' The list is refilled so it shows the change (custInputForm cleared custendi).
+        ' As after Add: the list is enabled again and refilled so it shows the change
+        ' (custInputForm cleared custendi).
+        Me.Enabled = True
         custForm_VisibleChanged(0, Nothing)
         Me.BringToFront()
     End Sub

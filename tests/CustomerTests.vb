@@ -261,4 +261,103 @@ Public Class CustomerTests
                End Sub)
         Assert.Equal({"Point: You are about to Abort changers" & vbCr & "Press Yes to Abort Changes"}, Ui.Messages.ToArray())
     End Sub
+    <Fact>
+    Public Sub InputHelpersFillCheckAndCopy()
+        Begin()
+        Dim seen As New List(Of String)
+        Dim today As String = Format(Now, "dd-MM-yyyy")
+        OnDialog(Sub(f)
+                     Dim c As custForm = CType(f, custForm)
+                     Pick(c, "b"c) : Settle()
+                     Raise(c.PhBox, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                     seen.Add(Clipboard.GetText())
+                     OnDialog(Sub(g)
+                                  Dim d As custInputForm = CType(g, custInputForm)
+                                  Ui.Click(d.swapBut)
+                                  seen.Add(d.Addressbox1.Text & "/" & d.AddressBox2.Text & "/" & d.cityBox2.Text)
+                                  Ui.Click(d.swapBut)
+                                  Ui.Click(d.nowbut) : Ui.Click(d.todaybut)
+                                  seen.Add(d.LastDatebox.Text & " " & d.acctbox.Text)
+                                  d.citybox1.Text = "geelong" : d.Pcodebox1.Text = ""
+                                  Raise(d.citybox1, "OnLeave", EventArgs.Empty)
+                                  seen.Add(d.citybox1.Text & " " & Trim(d.Pcodebox1.Text))
+                                  d.LinkBox.Text = "4" : Raise(d.LinkBox, "OnLeave", EventArgs.Empty)
+                                  d.LinkBox.Text = "1" : Raise(d.LinkBox, "OnLeave", EventArgs.Empty) : d.LinkBox.Text = ""
+                                  Ui.Click(d.ResizeNoteBut)
+                                  seen.Add(d.Notepanel.Width.ToString())
+                                  Ui.Click(d.ResizeNoteBut)
+                                  Ui.Dialogs.Enqueue(AddressOf ChangeWord)
+                                  d.notesbox.Text = "Prefers emial."
+                                  Ui.Click(d.spellnoteBut)
+                                  Ui.Dialogs.Enqueue(AddressOf ChangeWord)
+                                  Raise(d.memoBox, "OnEnter", EventArgs.Empty)
+                                  d.memoBox.Text = "Ring teh shop"
+                                  Raise(d.memoBox, "OnLeave", EventArgs.Empty)
+                                  seen.Add(d.notesbox.Text & " " & d.memoBox.Text)
+                                  Raise(d.phbox, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
+                                  Ui.Answers.Enqueue(DialogResult.Yes)
+                                  Ui.Click(d.texitbut)
+                              End Sub)
+                     Ui.Click(c.changebut)
+                     Ui.Click(c.exitbut)
+                 End Sub)
+        Ui.Run(Sub()
+                   Ui.Click(Till.Form.custBut)
+                   Ui.Click(Till.Form.CustListBut)
+               End Sub)
+        Finish()
+        Assert.Equal({"0353 111 222 ", "/12 High St/Ballarat", today & " " & today, "Geelong 3220", "741", "Prefers email. Ring the shop"}, seen.ToArray())
+        Assert.Equal({"NOW LINKED: THIS ACCOUNT IS LINKED TO :" & vbCr & "Jones Plumbing " & vbCr & vbCr & "4 Moor Rd" & vbCr & "Geelong 3220",
+                      "SUPPLIER LINK: The Customer you have linked to is not a valid supplier",
+                      "Point: No Phone Dialing Setups found" & vbCr & "Check Setups in Phone Book",
+                      "Point: You are about to Abort changers" & vbCr & "Press Yes to Abort Changes"}, Ui.Messages.ToArray())
+        Ui.Run(Sub() Assert.Equal("Ballarat", Trim(Record(3).city0)))
+    End Sub
+
+    ''' <summary>Answers the spelling dialog by changing the word to the English one.</summary>
+    Private Shared Sub ChangeWord(ByVal dialog As Form)
+        Dim box As TextBox = dialog.Controls.OfType(Of TextBox)().First()
+        box.Text = If(box.Text.StartsWith("e"), "email", "the")
+        dialog.DialogResult = DialogResult.OK
+    End Sub
+
+    <Fact>
+    Public Sub PrintsOneContactAndTheList()
+        Begin()
+        Dim out As String = "/var/spool/cups-pdf/out"
+        Dim before As New HashSet(Of String)(Directory.GetFiles(out))
+        OnDialog(Sub(f)
+                     Dim c As custForm = CType(f, custForm)
+                     Pick(c, "b"c)
+                     Ui.Answers.Enqueue(DialogResult.Yes)
+                     Ui.Dialogs.Enqueue(Sub(u) Ui.Click(CType(u, utilform).Printbut))
+                     Ui.Click(c.printBut)
+                     Ui.Answers.Enqueue(DialogResult.No)
+                     Ui.Dialogs.Enqueue(Sub(u) Ui.Click(CType(u, utilform).Printbut))
+                     Ui.Click(c.printBut)
+                     Ui.Click(c.exitbut)
+                 End Sub)
+        Ui.Run(Sub()
+                   Ui.Click(Till.Form.custBut)
+                   Ui.Click(Till.Form.CustListBut)
+               End Sub)
+        Finish()
+        Dim made As String() = {}
+        For wait As Integer = 1 To 60
+            made = Directory.GetFiles(out).Where(Function(p) Not before.Contains(p)).OrderBy(Function(p) File.GetLastWriteTime(p)).ToArray()
+            If made.Length >= 2 Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.Equal(2, made.Length)
+        Assert.Contains("BROWN", PdfText(made(0)))
+        Assert.Contains("JONES PLUMBING", PdfText(made(1)))
+        Assert.Contains("Total Listed = 5", PdfText(made(1)))
+    End Sub
+
+    Private Shared Function PdfText(ByVal pdf As String) As String
+        Dim run As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text As String = run.StandardOutput.ReadToEnd()
+        run.WaitForExit()
+        Return text
+    End Function
 End Class
