@@ -406,6 +406,10 @@ Partial Public Class custForm
         Me.Cursor = Cursors.Default
         CUSTNEW = 0
         custInputForm.ShowDialog()
+        ' As after Add: the list is enabled again and refilled so it shows the change
+        ' (custInputForm cleared custendi).
+        Me.Enabled = True
+        custForm_VisibleChanged(0, Nothing)
         Me.BringToFront()
     End Sub
 
