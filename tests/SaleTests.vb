@@ -153,6 +153,38 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub EditingDeletingAndScrollingLinesKeepTotalsAndStock()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   loadone("Stock.Pbf", 0, 1, 1, 416)
+                   Dim bolts = CInt(Val(partrec0.Stock0))
+                   For Each part In {"BOLT10", "NUT10"}
+                       f.scanBox.Text = part
+                       Ui.Key(f.scanBox, Keys.T)
+                       Ui.Key(f.scanBox, Keys.Return)
+                   Next
+                   Ui.Click(f.editBut)
+                   Ui.Raise(f.QtyBox1, "OnEnter", EventArgs.Empty)
+                   f.QtyBox1.Text = "3"
+                   Ui.Raise(f.QtyBox1, "OnLeave", EventArgs.Empty)
+                   Ui.Click(f.editokBut)
+                   Assert.Equal(3.85, Val(PosTop0.total0))
+                   loadone("Stock.Pbf", 0, 1, 1, 416)
+                   Assert.Equal(bolts - 3, CInt(Val(partrec0.Stock0)))
+                   Ui.Click(f.listDnBut)
+                   Assert.Equal(1, f.botrecnum)
+                   Ui.Click(f.deletebut)
+                   Assert.Equal(3.3, Val(PosTop0.total0))
+                   Ui.Click(f.listUpBut)
+                   Assert.Equal(0, f.botrecnum)
+                   Assert.Empty(Ui.Messages)
+                   Ui.Click(f.AbortBut)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()
