@@ -185,6 +185,32 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub ChangingThePriceLevelRepricesTheLines()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   loadone("Stock.Pbf", 0, 3, 1, 416)
+                   partrec0.Trade0 = "1.80"
+                   saveone("Stock.Pbf", 0, 3, 1, 416)
+                   f.scanBox.Text = "AXLE5"
+                   Ui.Key(f.scanBox, Keys.T)
+                   Ui.Key(f.scanBox, Keys.Return)
+                   Assert.Equal(2.2, Val(PosTop0.total0))
+                   Ui.Click(f.custBut)
+                   Ui.Answers.Enqueue(DialogResult.Yes)
+                   f.TradeCk.Checked = True
+                   Assert.Equal(1.8, Val(PosTop0.total0))
+                   Assert.Equal({"Change Price Rate: Do you wish to reset sell amounts to the Trade rate?"}, Ui.Messages)
+                   Ui.Answers.Enqueue(DialogResult.Yes)
+                   f.RetailCk.Checked = True
+                   Assert.Equal(2.2, Val(PosTop0.total0))
+                   Ui.Click(f.scanBut)
+                   Ui.Click(f.AbortBut)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()
