@@ -211,6 +211,32 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub SurchargeAndDiscountOnTheTotalAddTheirLines()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   f.scanBox.Text = "AXLE5"
+                   Ui.Key(f.scanBox, Keys.T)
+                   Ui.Key(f.scanBox, Keys.Return)
+                   For Each entry In {"3.00", "10"}
+                       Dim typed = entry
+                       Ui.Dialogs.Enqueue(Sub(pad As Form)
+                                              CType(pad, utilform).TextBox.Text = typed
+                                              Ui.Click(CType(pad, utilform).okBut)
+                                          End Sub)
+                       Ui.Click(If(entry = "10", f.discountTotBut, f.adjTotBut))
+                   Next
+                   Assert.Equal("- Surcharge", Trim(posBot0.posItem0(1).partnum0))
+                   Assert.Equal(0.8, Val(posBot0.posItem0(1).Sell0))
+                   Assert.Equal("- Discount", Trim(posBot0.posItem0(2).partnum0))
+                   Assert.Equal(2.7, Val(PosTop0.total0))
+                   Assert.Empty(Ui.Messages)
+                   Ui.Click(f.AbortBut)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()
