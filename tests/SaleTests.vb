@@ -237,6 +237,37 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub StaffAreChosenBehindTheChangePin()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   pinSetup0.pinChange0 = "1234"
+                   f.LockStaffCk.Checked = True
+                   For Each typed In {"1111", "1234"}
+                       Dim pin = typed
+                       Ui.Dialogs.Enqueue(Sub(ask As Form)
+                                              CType(ask, PasswordForm).PasswordBox.Text = pin
+                                              Ui.Click(CType(ask, PasswordForm).OK_Button)
+                                          End Sub)
+                       Ui.Click(f.staffBut)
+                       Assert.Equal(pin = "1234", f.staffPanel.Visible)
+                   Next
+                   f.salesCombo.SelectedIndex = 1
+                   Ui.Key(f.salesCombo, Keys.Enter)
+                   Assert.Equal("Bob", f.StaffLabel.Text)
+                   Assert.Equal("02", PosTop0.Staff0)
+                   f.LockStaffCk.Checked = False
+                   pinSetup0.pinChange0 = ""
+                   Ui.Click(f.staffBut)
+                   f.salesCombo.SelectedIndex = 0
+                   Ui.Key(f.salesCombo, Keys.Enter)
+                   Assert.Equal("Anne", f.StaffLabel.Text)
+               End Sub)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()

@@ -39,7 +39,7 @@ Public Module Till
         cat0(1).catrec0 = "001" : cat0(1).catnam0 = "Sales"
         saveone("catnames.fil", 0, 1, 2, catln)
         For I As Integer = 1 To 50
-            User0(I).userNum0 = Format(I, "00") : User0(I).username0 = If(I = 1, "Anne", "")
+            User0(I).userNum0 = Format(I, "00") : User0(I).username0 = If(I = 1, "Anne", If(I = 2, "Bob", ""))
             saveone("UserName.fil", 0, I, 4, Userln)
         Next
         pinSetup0.user0 = "01"
