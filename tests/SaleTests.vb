@@ -268,6 +268,29 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub AnUnfinishedSaleStaysOnExitAndTheNextStartRestoresIt()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   f.scanBox.Text = "NUT10"
+                   Ui.Key(f.scanBox, Keys.T)
+                   Ui.Key(f.scanBox, Keys.Return)
+                   PosTop0.loadedInv0 = "0"
+                   Ui.Answers.Enqueue(DialogResult.No)
+                   Ui.Click(f.texitbut)
+                   Assert.True(f.Visible)
+                   cleanposbot(posBot0.posItem0(0))
+                   restart = 0
+                   f.pointForm_Load(Nothing, Nothing)
+                   Assert.Equal("NUT10", Trim(posBot0.posItem0(0).partnum0))
+                   Assert.Equal("NUT10", Trim(f.partBox1.Text))
+                   Assert.Equal({"Abort Sale: Do You wish to Abort this Invoice?", "Found Invoice: An already started invoice has been found"}, Ui.Messages)
+                   Ui.Click(f.AbortBut)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()
