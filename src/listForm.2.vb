@@ -31,6 +31,7 @@ Partial Public Class listForm
         ' This runs each time the form is shown, so the list is rebuilt on every return to it.
         If Me.Visible = False Then Exit Sub
 
+        salesCombo.Items.Clear()
         For I = 1 To 50
             salesCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)
         Next

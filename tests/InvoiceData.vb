@@ -3,7 +3,7 @@ Imports Point.rwmod
 
 ''' <summary>
 ''' Invoices and other data for the invoice tests, made through the program's own records and
-''' routines (cleanInvTop, cleanInvline, saveInvoice, saveone) as the sale screen saves them.
+''' routines (cleanInvTop, cleanInvline, saveInvoice, saveone) as the sale screen and setups save them.
 ''' </summary>
 Friend Module InvoiceData
     Public Sub MakeInvoice(ByVal book As String, ByVal num As Integer, ByVal stat As String, ByVal act As Integer,
@@ -22,13 +22,29 @@ Friend Module InvoiceData
         saveInvoice(book, num)
     End Sub
 
+    ''' <summary>A receipts category, a bank and customer 2 on points, as their setups save them.</summary>
+    Public Sub MakeLedgerSetup()
+        cat0(102).catrec0 = "102" : cat0(102).catnam0 = "Debtor Receipts"
+        saveone("catnames.fil", 0, 102, 2, catln)
+        bank0(2).bankname0 = "Cheque Account"
+        saveone("bank.fil", 0, 2, 8, bkln)
+        loadone("ANamedata.bw1", 0, 2, 10, custln)
+        custrec0.pointYN0 = "1" : custrec0.pointBAL0 = "0"
+        saveone("ANamedata.bw1", 0, 2, 10, custln)
+    End Sub
+
+    Public Function CustomerPoints() As String
+        loadone("ANamedata.bw1", 0, 2, 10, custln)
+        Return Trim(custrec0.pointBAL0)
+    End Function
+
     ''' <summary>The invoice as saved now.</summary>
     Public Function Saved(ByVal book As String, ByVal num As Integer) As InvTop
         loadone(book & "invtop.iv4", 0, num, 20, IvTopLn)
         Return IvTopRec0
     End Function
 
-    ''' <summary>The ledger lines of this month's ledger file for one invoice.</summary>
+    ''' <summary>This month's ledger lines for one invoice.</summary>
     Public Function LedgerLines(ByVal inv As String) As List(Of LedReccord)
         Dim found As New List(Of LedReccord)
         Dim file As String = datemonth0 & datedash0 & dateyear0 & ".led"
@@ -48,5 +64,31 @@ Friend Module InvoiceData
             shown.Add(item.SubItems(1).Text & " " & item.SubItems(4).Text & " " & item.SubItems(9).Text.Trim())
         Next
         Return shown
+    End Function
+
+    ''' <summary>PDFs the CUPS stand-in has written so far.</summary>
+    Public Function Pdfs() As String()
+        Return Directory.GetFiles("/var/spool/cups-pdf/out", "*.pdf")
+    End Function
+
+    ''' <summary>Waits for count new PDFs past those seen before, and gives their text, oldest first.</summary>
+    Public Function NewPdfText(ByVal before As String(), ByVal count As Integer) As List(Of String)
+        Dim fresh As String() = {}
+        For wait As Integer = 1 To 60
+            fresh = Pdfs().Except(before).ToArray()
+            If fresh.Length >= count Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Threading.Thread.Sleep(500)
+        Return fresh.OrderBy(Function(f) File.GetLastWriteTime(f)).Select(AddressOf PdfText).ToList()
+    End Function
+
+    Private Function PdfText(ByVal pdf As String) As String
+        Dim info As New Diagnostics.ProcessStartInfo("pdftotext", "-layout " & Chr(34) & pdf & Chr(34) & " -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using run As Diagnostics.Process = Diagnostics.Process.Start(info)
+            Dim text As String = run.StandardOutput.ReadToEnd()
+            run.WaitForExit()
+            Return text
+        End Using
     End Function
 End Module

@@ -64,6 +64,8 @@ Public Module Ui
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
+        ' A default form instance that was hidden may be shown modal again: answer it again then.
+        handled.RemoveWhere(Function(f) Not f.Visible)
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not open.Modal OrElse Not open.Visible OrElse handled.Contains(open) Then Continue For
             handled.Add(open)
