@@ -264,7 +264,7 @@ Partial Public Class Payform
             ' A blank creation date or a year before 2000 falls back to the first entry's invoice
             ' year and month.
             If Trim(LEDrec0.crdate0) = "" Or Val(Mid(LEDrec0.crdate0, 1, 4)) < 2000 Then
-                LEDrec0.crdate0 = ivpayaray0(0).IYear0 + "-" + ivpayaray0(0).IMonth0
+                LEDrec0.crdate0 = ivpayaray0(0).IYear0 + ivpayaray0(0).IMonth0
                 MsgBox(" Creation Date was reset to " + ivpayaray0(0).IYear0 + "-" + ivpayaray0(0).IMonth0)
             End If
             LEDrec0.year0 = Strings.Right(filedate0, 4)
@@ -352,9 +352,9 @@ Partial Public Class Payform
                 LEDrec0.remit0 = "0000-000"
                 LEDrec0.deposit0 = " "
                 LEDrec0.bkrec0 = "0"
-                ' The creation date here is already six digits, so characters 1 to 4 and 5 to 6
-                ' are joined as they stand.
-                LEDrec0.crdate0 = Mid(ivpayaray0(0).crdate0, 1, 4) + Mid(ivpayaray0(0).crdate0, 5, 2)
+                ' Each invoice's own creation date (yyyymmdd) gives its year and month, characters 1
+                ' to 4 and 5 to 6.
+                LEDrec0.crdate0 = Mid(ivpayaray0(I).crdate0, 1, 4) + Mid(ivpayaray0(I).crdate0, 5, 2)
                 If Trim(LEDrec0.crdate0) = "" Or Val(Mid(LEDrec0.crdate0, 1, 4)) < 2000 Then
                     LEDrec0.crdate0 = ivpayaray0(0).IYear0 + ivpayaray0(0).IMonth0
                     MsgBox(" Creation Date was reset to " + ivpayaray0(0).IYear0 + "-" + ivpayaray0(0).IMonth0)

@@ -44,15 +44,19 @@ Friend Module InvoiceData
         Return IvTopRec0
     End Function
 
-    ''' <summary>This month's ledger lines for one invoice.</summary>
+    ''' <summary>This month's ledger lines for one invoice, read as the ledger program reads them.</summary>
     Public Function LedgerLines(ByVal inv As String) As List(Of LedReccord)
         Dim found As New List(Of LedReccord)
-        Dim file As String = datemonth0 & datedash0 & dateyear0 & ".led"
-        If Not IO.File.Exists(NetPath & file) Then Return found
-        For n As Integer = 1 To CInt(New FileInfo(NetPath & file).Length \ RCln)
-            loadone(file, 0, n, 15, RCln)
-            If Trim(LEDrec0.inv0) = inv Then found.Add(LEDrec0)
+        Dim file As String = NetPath & datemonth0 & datedash0 & dateyear0 & ".led"
+        If Not IO.File.Exists(file) Then Return found
+        Dim f As Integer = FreeFile()
+        FileOpen(f, file, OpenMode.Random, , , RCln)
+        For n As Integer = 1 To CInt(New FileInfo(file).Length \ RCln)
+            Dim line As LedReccord = Nothing
+            FileGet(f, line, n)
+            If Trim(line.inv0) = inv Then found.Add(line)
         Next
+        FileClose(f)
         Return found
     End Function
 

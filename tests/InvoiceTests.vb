@@ -5,14 +5,19 @@ Imports Point.rwmod
 Public Class InvoiceTests
     ''' <summary>Opens the invoice list from the sale screen's Inv / Layby button and works in it.</summary>
     Private Shared Sub InList(ByVal work As Action(Of listForm))
-        Ui.Dialogs.Enqueue(Sub(f)
-                               Try
-                                   work(DirectCast(f, listForm))
-                               Finally
-                                   If f.Visible Then Ui.Click(DirectCast(f, listForm).exitbut)
-                               End Try
-                           End Sub)
+        Later(Sub(f)
+                  Try
+                      work(DirectCast(f, listForm))
+                  Finally
+                      If f.Visible Then Ui.Click(DirectCast(f, listForm).exitbut)
+                  End Try
+              End Sub)
         Ui.Click(Till.Form.listInvBut)
+    End Sub
+
+    ''' <summary>Answers the next modal form from its own message loop, so boxes it opens are answered too.</summary>
+    Private Shared Sub Later(ByVal work As Action(Of Form))
+        Ui.Dialogs.Enqueue(Sub(f) f.BeginInvoke(work, f))
     End Sub
 
     ''' <summary>The find panel for all accounts: all kinds, paid or not, with a text to find.</summary>
@@ -114,5 +119,114 @@ Public Class InvoiceTests
                End Sub)
         Assert.Equal({"S2 Inv-Odue $20.00", "S1 Inv-Odue $10.00"}, sorted)
         Assert.StartsWith("S1 *", picked)
+    End Sub
+    ''' <summary>The sale screen's payment box: Eftpos for the whole amount, then Paid.</summary>
+    Private Shared Sub PayByEftpos()
+        Ui.Dialogs.Enqueue(Sub(f)
+                               Dim u As utilform = DirectCast(f, utilform)
+                               Ui.Click(u.EftposCk) : Ui.Click(u.paidSaleBut)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PayOneInvoiceGoesBackToTheSaleScreenAndIsPaid()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   MakeInvoice("P", 1, "N", 2, "Pay One", 44)
+                   PayByEftpos()
+                   InList(Sub(l)
+                              FindAll(l, "PAY ONE") : Tag(l, "P1")
+                              Ui.Key(l.Listall, Keys.Enter)
+                          End Sub)
+               End Sub)
+        Dim paid = Saved("P", 1)
+        Assert.Equal("P0", paid.Stat0 & paid.locktag0)
+        Assert.Equal(0, Val(PosTop0.total0))
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PayByNumberAsksForTheInvoiceAndPaysIt()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   MakeInvoice("N", 1, "N", 2, "Pay Number", 33)
+                   Ui.Dialogs.Enqueue(Sub(f)
+                                          f.Controls.OfType(Of TextBox)().Concat(f.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of TextBox)())).First().Text = "n1"
+                                          f.DialogResult = DialogResult.OK
+                                      End Sub)
+                   PayByEftpos()
+                   InList(Sub(l) Ui.Click(l.paynumberBut))
+               End Sub)
+        Assert.Equal("P0", Saved("N", 1).Stat0 & Saved("N", 1).locktag0)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PayAsMultipleWritesALedgerLinePerInvoiceWithItsOwnCreationDate()
+        Till.Start()
+        Ui.Messages.Clear()
+        Dim shown As List(Of String)
+        Ui.Run(Sub()
+                   MakeLedgerSetup()
+                   MakeInvoice("M", 1, "N", 2, "Multi Pay", 100, crdate:="20240110", points:=5)
+                   MakeInvoice("M", 2, "N", 2, "Multi Pay", 50, crdate:="20240220", points:=3)
+                   MakeInvoice("M", 3, "N", 2, "Multi Pay", 30, crdate:="20240305")
+                   InList(Sub(l)
+                              FindAll(l, "MULTI PAY") : Tag(l, "M1", "M2", "M3")
+                              Later(Sub(f)
+                                                     Dim p As Payform = DirectCast(f, Payform)
+                                                     Ui.Click(p.cashCk)
+                                                     p.amtbox.Text = "150.00" : p.creatbox.Text = ""
+                                                     Ui.Click(p.multbut)
+                                                 End Sub)
+                              Ui.Click(l.PayBut)
+                              shown = Mine(l, "M")
+                          End Sub)
+               End Sub)
+        Assert.Equal({"M1 Invoice $30.00<", "M2 Paid $50.00", "M3 Paid $30.00"}, shown.OrderBy(Function(r) r))
+        Assert.Equal("N70.00", Saved("M", 1).Stat0 & Trim(IvTopRec0.PartPaid0))
+        Dim lines = {"M1", "M2", "M3"}.Select(Function(i) LedgerLines(i).Single()).ToList()
+        Assert.Equal({"00000070.00", "00000050.00", "00000030.00"}, lines.Select(Function(x) Trim(x.RecTot0)))
+        Assert.Equal({"202401", "202402", "202403"}, lines.Select(Function(x) x.crdate0))
+        Assert.Equal("3", CustomerPoints())
+        Assert.Equal({"Point:  Creation Date was reset to 2024-01"}, Ui.Messages.Select(Function(m) m.Trim()))
+    End Sub
+
+    <Fact>
+    Public Sub PayAsOneWithChosenCategoryAndBankMarksEachInvoicePaid()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   MakeLedgerSetup()
+                   MakeInvoice("O", 1, "N", 2, "One Pay", 40, crdate:="20240412")
+                   MakeInvoice("O", 2, "N", 2, "One Pay", 60, points:=4)
+                   InList(Sub(l)
+                              FindAll(l, "ONE PAY") : Tag(l, "O1", "O2")
+                              Later(Sub(f)
+                                                     Dim p As Payform = DirectCast(f, Payform)
+                                                     Ui.Click(p.chequeCk)
+                                                     Ui.Dialogs.Enqueue(Sub(c)
+                                                                            Dim cats As ListView = DirectCast(c, catsuppform).listcats
+                                                                            Dim row = Enumerable.Range(0, 50).First(Function(n) cats.Items(n).Text = "102")
+                                                                            cats.Items(row).Focused = True : cats.Items(row).Selected = True
+                                                                            Ui.Key(cats, Keys.Enter)
+                                                                        End Sub)
+                                                     Ui.Click(p.catbut)
+                                                     p.bankbox.Text = "2"
+                                                     Ui.Click(p.okbut)
+                                                 End Sub)
+                              Ui.Click(l.PayBut)
+                          End Sub)
+               End Sub)
+        Assert.Equal("P", Saved("O", 2).Stat0)
+        Assert.Equal("P", Saved("O", 1).Stat0)
+        loadInvoice("O", 1)
+        Assert.StartsWith("*FULLY PAID*", ivlist0(2).partnum0)
+        Dim line = LedgerLines("O1").Single()
+        Assert.Equal("102 02 CHEQUE 00000100.00 202404", line.cat0 & " " & line.BANK0 & " " & Trim(line.chk0) & " " & line.RecTot0 & " " & line.crdate0)
+        Assert.Equal("4", CustomerPoints())
+        Assert.Empty(Ui.Messages)
     End Sub
 End Class
