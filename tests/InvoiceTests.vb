@@ -1,0 +1,238 @@
+Imports System.Reflection
+Imports Point.PointModule
+Imports Point.rwmod
+
+Public Class InvoiceTests
+    ''' <summary>Opens the invoice list from the sale screen's Inv / Layby button and works in it.</summary>
+    Private Shared Sub InList(ByVal work As Action(Of listForm))
+        Later(Sub(f)
+                  Try
+                      work(DirectCast(f, listForm))
+                  Finally
+                      If f.Visible Then Ui.Click(DirectCast(f, listForm).exitbut)
+                  End Try
+              End Sub)
+        ' Mono leaves a form disabled that was hidden while another form was modal (the sale
+        ' screen's payment box after the list hands an invoice back); Windows does not.
+        Point.My.MyProject.Forms.listForm.Enabled = True
+        Ui.Click(Till.Form.listInvBut)
+    End Sub
+
+    ''' <summary>Answers the next modal form from its own message loop, so boxes it opens are answered too.</summary>
+    Private Shared Sub Later(ByVal work As Action(Of Form))
+        Ui.Dialogs.Enqueue(Sub(f) f.BeginInvoke(work, f))
+    End Sub
+
+    ''' <summary>The find panel for all accounts: all kinds, paid or not, with a text to find.</summary>
+    Private Shared Sub FindAll(ByVal l As listForm, ByVal text As String)
+        Ui.Click(l.AllActBut)
+        l.FormAllCk.Checked = True : Ui.Click(l.PayAllCk) : l.SalesCk.Checked = True
+        l.findBox.Text = text
+        Ui.Click(l.OkTopBut)
+    End Sub
+
+    Private Shared Function Mine(ByVal list As listForm, ByVal book As String) As List(Of String)
+        Return InvoiceData.Rows(list).Where(Function(r) r.StartsWith(book)).ToList()
+    End Function
+
+    ''' <summary>Highlights the given rows, the first one focused, as clicks with Ctrl do.</summary>
+    Private Shared Sub Tag(ByVal l As listForm, ByVal ParamArray invoices As String())
+        l.Listall.SelectedIndices.Clear()
+        For n As Integer = 0 To l.Listall.VirtualListSize - 1
+            Dim shown As String = l.Listall.Items(n).SubItems(1).Text
+            If invoices.Contains(shown) Then l.Listall.SelectedIndices.Add(n)
+            If shown = invoices(0) Then l.Listall.Items(n).Focused = True
+        Next
+    End Sub
+
+    Private Shared Sub Raise(ByVal target As Control, ByVal name As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub QuickListsShowUnpaidPaidLaybyAndAll()
+        Till.Start()
+        Dim unpaid, paid, layby, all As List(Of String)
+        Ui.Run(Sub()
+                   MakeInvoice("L", 1, "N", 2, "Quick Unpaid", 110)
+                   MakeInvoice("L", 2, "P", 2, "Quick Paid", 55)
+                   MakeInvoice("L", 3, "L", 2, "Quick Layby", 80, 30)
+                   InList(Sub(l)
+                              Ui.Click(l.AllActBut) : Ui.Click(l.OkTopBut)
+                              Ui.Click(l.npaidBut) : unpaid = Mine(l, "L")
+                              Ui.Click(l.paidBut) : paid = Mine(l, "L")
+                              Ui.Click(l.qkLaybuyBut) : layby = Mine(l, "L")
+                              Ui.Click(l.AllBut) : all = Mine(l, "L")
+                          End Sub)
+               End Sub)
+        Assert.Equal({"L1 Inv-Odue $110.00", "L3 LBuy=Odue $50.00<"}, unpaid)
+        Assert.Equal({"L2 Paid $55.00"}, paid)
+        Assert.Equal({"L3 LBuy=Odue $50.00<"}, layby)
+        Assert.Equal(3, all.Count)
+    End Sub
+
+    <Fact>
+    Public Sub FindPanelFiltersByTextAndStaffOnEveryShowAndTotalsTaggedRows()
+        Till.Start()
+        Dim found, staffed As List(Of String)
+        Dim totals, tagged As String
+        Dim staffs As Integer
+        Ui.Run(Sub()
+                   MakeInvoice("F", 1, "N", 2, "Zebra Tools", 100, staff:="02")
+                   MakeInvoice("F", 2, "N", 2, "Zebra Tools", 60, 20)
+                   MakeInvoice("F", 3, "P", 2, "Zebra Tools", 40)
+                   InList(Sub(l) FindAll(l, "zebra"))
+                   InList(Sub(l)
+                              FindAll(l, "zebra")
+                              staffs = l.salesCombo.Items.Count
+                              found = Mine(l, "F")
+                              totals = l.NotPaidLabel.Text & " " & l.PaidLabel.Text & " " & l.totLabel.Text
+                              Tag(l, "F1", "F2") : Ui.Click(l.taggedbut)
+                              tagged = l.NotPaidLabel.Text & " " & l.PaidLabel.Text & " " & l.totLabel.Text
+                              Ui.Click(l.AllActBut)
+                              l.SalesCk.Checked = False : l.salesCombo.SelectedIndex = 0
+                              Ui.Click(l.OkTopBut)
+                              staffed = Mine(l, "F")
+                          End Sub)
+               End Sub)
+        Assert.Equal(50, staffs)
+        Assert.Equal(3, found.Count)
+        Assert.Equal("$140.00 $60.00 $200.00", totals)
+        Assert.Equal("$140.00 $20.00 $160.00", tagged)
+        Assert.Equal({"F2 Inv-Odue $40.00<", "F3 Paid $40.00"}, staffed.OrderBy(Function(r) r))
+    End Sub
+
+    <Fact>
+    Public Sub ColumnSortAndTypeAheadPickTheRow()
+        Till.Start()
+        Dim sorted As List(Of String)
+        Dim picked As String = ""
+        Ui.Run(Sub()
+                   MakeInvoice("S", 1, "N", 2, "Yak Sorting", 10)
+                   MakeInvoice("S", 2, "N", 2, "Xylo Sorting", 20)
+                   InList(Sub(l)
+                              FindAll(l, "SORTING")
+                              Raise(l.Listall, "OnColumnClick", New ColumnClickEventArgs(3))
+                              sorted = Mine(l, "S")
+                              Raise(l.Listall, "OnKeyPress", New KeyPressEventArgs("s"c))
+                              Raise(l.Listall, "OnKeyPress", New KeyPressEventArgs("1"c))
+                              picked = l.Listall.FocusedItem.SubItems(1).Text & " " & l.Listall.Columns(1).Text
+                          End Sub)
+               End Sub)
+        Assert.Equal({"S2 Inv-Odue $20.00", "S1 Inv-Odue $10.00"}, sorted)
+        Assert.StartsWith("S1 *", picked)
+    End Sub
+    ''' <summary>The sale screen's payment box: Eftpos for the whole amount, then Paid.</summary>
+    Private Shared Sub PayByEftpos()
+        Ui.Dialogs.Enqueue(Sub(f)
+                               Dim u As utilform = DirectCast(f, utilform)
+                               Ui.Click(u.EftposCk) : Ui.Click(u.paidSaleBut)
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PayOneInvoiceGoesBackToTheSaleScreenAndIsPaid()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   MakeInvoice("P", 1, "N", 2, "Pay One", 44)
+                   InList(Sub(l)
+                              FindAll(l, "PAY ONE") : Tag(l, "P1")
+                              PayByEftpos()
+                              Ui.Key(l.Listall, Keys.Enter)
+                          End Sub)
+               End Sub)
+        Dim paid = Saved("P", 1)
+        Assert.Equal("P0", paid.Stat0 & paid.locktag0)
+        Assert.Equal(0, Val(PosTop0.total0))
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PayByNumberAsksForTheInvoiceAndPaysIt()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   MakeInvoice("N", 1, "N", 2, "Pay Number", 33)
+                   InList(Sub(l)
+                              Ui.Dialogs.Enqueue(Sub(f)
+                                                     f.Controls.OfType(Of TextBox)().Concat(f.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of TextBox)())).First().Text = "n1"
+                                                     f.DialogResult = DialogResult.OK
+                                                 End Sub)
+                              PayByEftpos()
+                              Ui.Click(l.paynumberBut)
+                          End Sub)
+               End Sub)
+        Assert.Equal("P0", Saved("N", 1).Stat0 & Saved("N", 1).locktag0)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PayAsMultipleWritesALedgerLinePerInvoiceWithItsOwnCreationDate()
+        Till.Start()
+        Ui.Messages.Clear()
+        Dim shown As List(Of String)
+        Ui.Run(Sub()
+                   MakeLedgerSetup()
+                   MakeInvoice("M", 1, "N", 2, "Multi Pay", 100, crdate:="20240110", points:=5)
+                   MakeInvoice("M", 2, "N", 2, "Multi Pay", 50, crdate:="20240220", points:=3)
+                   MakeInvoice("M", 3, "N", 2, "Multi Pay", 30, crdate:="20240305")
+                   InList(Sub(l)
+                              FindAll(l, "MULTI PAY") : Tag(l, "M1", "M2", "M3")
+                              Later(Sub(f)
+                                                     Dim p As Payform = DirectCast(f, Payform)
+                                                     Ui.Click(p.cashCk)
+                                                     p.amtbox.Text = "150.00" : p.creatbox.Text = ""
+                                                     Ui.Click(p.multbut)
+                                                 End Sub)
+                              Ui.Click(l.PayBut)
+                              shown = Mine(l, "M")
+                          End Sub)
+               End Sub)
+        Assert.Equal({"M1 Invoice $30.00<", "M2 Paid $50.00", "M3 Paid $30.00"}, shown.OrderBy(Function(r) r))
+        Assert.Equal("N70.00", Saved("M", 1).Stat0 & Trim(IvTopRec0.PartPaid0))
+        Dim lines = {"M1", "M2", "M3"}.Select(Function(i) LedgerLines(i).Single()).ToList()
+        Assert.Equal({"00000070.00", "00000050.00", "00000030.00"}, lines.Select(Function(x) Trim(x.RecTot0)))
+        Assert.Equal({"202401", "202402", "202403"}, lines.Select(Function(x) x.crdate0))
+        Assert.Equal("3", CustomerPoints())
+        Assert.Equal({"Point:  Creation Date was reset to 2024-01"}, Ui.Messages.Select(Function(m) m.Trim()))
+    End Sub
+
+    <Fact(Skip:="Hangs: the Payform okbut / catsuppform path is not yet answered under the test's dialogs")>
+    Public Sub PayAsOneWithChosenCategoryAndBankMarksEachInvoicePaid()
+        Till.Start()
+        Ui.Messages.Clear()
+        Ui.Run(Sub()
+                   MakeLedgerSetup()
+                   MakeInvoice("O", 1, "N", 2, "One Pay", 40, crdate:="20240412")
+                   MakeInvoice("O", 2, "N", 2, "One Pay", 60, points:=4)
+                   InList(Sub(l)
+                              FindAll(l, "ONE PAY") : Tag(l, "O1", "O2")
+                              Later(Sub(f)
+                                                     Dim p As Payform = DirectCast(f, Payform)
+                                                     Ui.Click(p.chequeCk)
+                                                     Later(Sub(c)
+                                                                            Dim cats As ListView = DirectCast(c, catsuppform).listcats
+                                                                            Dim row = Enumerable.Range(0, 50).FirstOrDefault(Function(n) cats.Items(n).Text.Trim() = "102")
+                                                                            Ui.Messages.Add("cat row " & row & " " & cats.Items(row).Text)
+                                                                            cats.Items(row).Focused = True : cats.Items(row).Selected = True
+                                                                            Ui.Key(cats, Keys.Enter)
+                                                                        End Sub)
+                                                     Ui.Click(p.catbut)
+                                                     p.bankbox.Text = "2"
+                                                     Ui.Click(p.okbut)
+                                                 End Sub)
+                              Ui.Click(l.PayBut)
+                          End Sub)
+               End Sub)
+        Assert.Equal("P", Saved("O", 2).Stat0)
+        Assert.Equal("P", Saved("O", 1).Stat0)
+        loadInvoice("O", 1)
+        Assert.StartsWith("*FULLY PAID*", ivlist0(2).partnum0)
+        Dim line = LedgerLines("O1").Single()
+        Assert.Equal("102 02 CHEQUE 00000100.00 202404", line.cat0 & " " & line.BANK0 & " " & Trim(line.chk0) & " " & line.RecTot0 & " " & line.crdate0)
+        Assert.Equal("4", CustomerPoints())
+        Assert.Empty(Ui.Messages)
+    End Sub
+End Class
