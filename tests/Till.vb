@@ -12,6 +12,7 @@ Public Module Till
     Public StartMessages As String()
 
     Public Sub Start()
+        Ui.Answers.Clear() : Ui.Dialogs.Clear() : Ui.Messages.Clear()
         If Form IsNot Nothing Then Return
         Ui.Run(Sub()
                    MakeData()

@@ -35,7 +35,9 @@ Public Module Ui
                              done.Set()
                          End Try
                      End Sub)
-            If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The form did not come back")
+            If Not done.Wait(TimeSpan.FromMinutes(1)) Then
+                Throw New TimeoutException("The form did not come back; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & If(f.Visible, " visible", "") & If(f.Enabled, "", " disabled") & If(f.Modal, " modal", ""))))
+            End If
         End Using
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
@@ -78,21 +80,39 @@ Public Module Ui
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
-        ' A form the program shows again (its default instance) is answered again.
-        handled.RemoveWhere(Function(f) Not f.Visible)
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not open.Modal OrElse Not open.Visible OrElse handled.Contains(open) Then Continue For
             handled.Add(open)
+            ' A form the program shows again (its default instance) is answered again.
+            AddHandler open.VisibleChanged, AddressOf Forget
             If open.GetType().Name.Contains("MessageBox") Then
                 Messages.Add(open.Text & ": " & MessageText(open))
                 open.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
             ElseIf Dialogs.Count > 0 Then
-                Dialogs.Dequeue()(open)
+                ' The action runs from the dialog's own message loop, not inside this tick: Mono's
+                ' timer does not tick again until its tick returns, and an action may open more boxes.
+                Dim action = Dialogs.Dequeue()
+                Dim dialog = open
+                open.BeginInvoke(New MethodInvoker(Sub()
+                                                       Try
+                                                           action(dialog)
+                                                       Catch ex As Exception
+                                                           Messages.Add("dialog " & dialog.Name & " failed: " & ex.Message)
+                                                           dialog.DialogResult = DialogResult.Cancel
+                                                       End Try
+                                                   End Sub))
             Else
                 Messages.Add("unexpected dialog " & open.Name)
                 open.DialogResult = DialogResult.Cancel
             End If
         Next
+    End Sub
+
+    Private Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
+        Dim shown = CType(sender, Form)
+        If shown.Visible Then Return
+        handled.Remove(shown)
+        RemoveHandler shown.VisibleChanged, AddressOf Forget
     End Sub
 
     Private Function MessageText(ByVal box As Form) As String
