@@ -7,7 +7,7 @@ Imports System.IO
 Partial Module rwmod
 
     ''' <summary>
-    ''' Fills posBot0.posItem0 from index 1 with every line of sale recnum in this till's bottom
+    ''' Fills posBot0.posItem0 from index 0 with every line of sale recnum in this till's bottom
     ''' archive for the day. Each record is ln characters.
     ''' </summary>
     Public Sub getArchiveBotLines(ByVal NameDate As String, ByVal recnum As Integer, ByVal Till As String, ByVal ln As Integer)
@@ -56,7 +56,6 @@ Partial Module rwmod
             ' Columns 152-158 hold the number of the sale record in the top archive that this line
             ' belongs to.
             If Val(Mid(rec, 152, 7)) = recnum Then
-                found = found + 1
 
                 posBot0.posItem0(found).recordNum0 = Mid(rec, 1, 5)
                 posBot0.posItem0(found).FileName0 = Mid(rec, 6, 8)
@@ -75,6 +74,7 @@ Partial Module rwmod
                 posBot0.posItem0(found).linkQty0 = Mid(rec, 146, 6) 'StatorPos
                 posBot0.posItem0(found).posInvRecnum0 = Mid(rec, 152, 7) 'positemNumAra
                 posBot0.posItem0(found).spare0 = Mid(rec, 159, 2)
+                found = found + 1
             End If
             ' Lines are taken to be stored in ascending sale order, so reading stops once past
             ' recnum.
