@@ -9,30 +9,31 @@ Partial Public Class setupform
 
         Dim Y As Integer
         Dim vS As String
+        Dim ratio As Double
 
-        ' J is the logo's width-to-height ratio, so a 280-wide logo with ratio 2 prints 140 tall.
-        J = Val(Trim(HEAD0(17).width0)) / Val(Trim(HEAD0(17).height0))
+        ' The logo's width-to-height ratio, so a 280-wide logo with ratio 2 prints 140 tall.
+        ratio = Val(Trim(HEAD0(17).width0)) / Val(Trim(HEAD0(17).height0))
 
         ' Each smaller size is shifted right to sit roughly centred in the 280 width, e.g.
         ' (280-140)/2 = 70.
         If Trim(posCompSetup0.IDPictSize0) = "FULL" Then
-            Y = 280 / J
+            Y = 280 / ratio
             listForm.PrintImage(e, LogoImage, 1, 1, 280, Y)
         End If
         If Trim(posCompSetup0.IDPictSize0) = "2/3" Then
-            Y = 186 / J
+            Y = 186 / ratio
             listForm.PrintImage(e, LogoImage, 48, 1, 186, Y)
         End If
         If Trim(posCompSetup0.IDPictSize0) = "1/2" Then
-            Y = 140 / J
+            Y = 140 / ratio
             listForm.PrintImage(e, LogoImage, 70, 1, 140, Y)
         End If
         If Trim(posCompSetup0.IDPictSize0) = "1/3" Then
-            Y = 105 / J
+            Y = 105 / ratio
             listForm.PrintImage(e, LogoImage, 90, 1, 105, Y)
         End If
         If Trim(posCompSetup0.IDPictSize0) = "1/4" Then
-            Y = 70 / J
+            Y = 70 / ratio
             listForm.PrintImage(e, LogoImage, 105, 1, 70, Y)
         End If
 
@@ -53,7 +54,7 @@ Partial Public Class setupform
         vS = "Last Line Printed"
         Printing.PrintText(e, vS, 10, Y, True)
 
-        ' J is reused as the line counter, and each feed line sits 15 below the one before.
+        ' J is the line counter, and each feed line sits 15 below the one before.
         For J = 1 To Val(posCompSetup0.docLines0)
             vS = "Feed Line " + J.ToString + " (normally a Blank line)"
             Printing.PrintText(e, vS, 10, 15 * J + Y, True)

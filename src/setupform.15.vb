@@ -30,6 +30,7 @@ Partial Public Class setupform
       'the tax belongs to the month takings occured - not the ledger date!!!
       ''log cash 
       posCompSetup0.DayCash0 = Format(Val(DayTakeAy0(0).cash0) - Val(DayTakeAy0(0).cashout0), "0.00")
+      saveone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
       loadone("PosInvNo.fil", 0, 1, 29, 10) 'load setups 
 
       ''log cards 1-5 cheque eftpos cash using correct tax 

@@ -50,8 +50,8 @@ Partial Public Class setupform
         ' Cancel or non-numeric text gives Val 0, which falls back to one copy.
         copys = Val(InputBox("How Many pages do you wish to print?", "Copies", "1"))
         If copys = 0 Then copys = 1
-        ' Nothing is printed here. The answers are only left in payoptPrn, copys and doctype.
         doctype = 6
+        listForm.printtype(0)
     End Sub
 
     Private Sub posBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
