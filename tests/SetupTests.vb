@@ -208,6 +208,8 @@ Public Class SetupTests
                                Ui.Answers.Enqueue(DialogResult.Yes)
                                Ui.Dialogs.Enqueue(Sub(d) SetupData.ChoosePrinter(d, "Docket"))
                                Ui.Click(s.printcalcBut)
+                               ' The docket printer is asked for only while none fits; drop the unused answer.
+                               Ui.Dialogs.Clear()
                                Ui.Answers.Enqueue(DialogResult.No)
                                Ui.Dialogs.Enqueue(Sub(d) Ui.Click(CType(d, utilform).Printbut))
                                Ui.Click(s.printcalcBut)
@@ -276,7 +278,7 @@ Public Class SetupTests
                End Sub)
     End Sub
 
-    <Fact(Skip:="Passes alone; in the full run a change-PIN box is left unanswered (see the issue 7 report)")>
+    <Fact>
     Public Sub PinsOpenRefuseAndKeepUnlocked()
         Within(Sub()
                    SetupData.SetPins("1234", "4321")

@@ -80,8 +80,6 @@ Public Module Ui
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
-        ' The program hides its forms and shows them again, so a hidden form is answered afresh.
-        handled.RemoveWhere(Function(f) Not f.Visible)
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not open.Modal OrElse Not open.Visible OrElse handled.Contains(open) Then Continue For
             handled.Add(open)
