@@ -20,6 +20,8 @@ Public Module SetupData
                    loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
                    loadone("AllSetup.fil", 0, 1, 6, SUln)
                    loadone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                   loadone("invSetup1.fil", 0, 1, 7, compsetupln)
+                   Till.Form.resetpos()
                    pinUnlocked = 0
                    Ui.Messages.Clear()
                End Sub

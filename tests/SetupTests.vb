@@ -34,6 +34,7 @@ Public Class SetupTests
         Till.Start()
         Ui.Run(Sub()
                    Dim restore = SetupData.Keep()
+                   File.Delete("DayTake1.pos")
                    Ui.Messages.Clear() : Ui.Dialogs.Clear() : Ui.Answers.Clear()
                    Try
                        body()
