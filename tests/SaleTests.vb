@@ -291,6 +291,29 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub ThePaidInvoiceReprintsAsA4AndAsADocket()
+        Till.Start()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   f.scanBox.Text = "BOLT10"
+                   Ui.Key(f.scanBox, Keys.T)
+                   Ui.Key(f.scanBox, Keys.Return)
+                   Ui.Dialogs.Enqueue(Sub(pad As Form) Ui.Click(CType(pad, utilform).okBut))
+                   Ui.Click(f.PayCashBut)
+                   Dim before = SetupData.Pdfs()
+                   Ui.Click(f.printlastBut)
+                   Assert.Single(SetupData.NewPdfs(before, 1))
+                   posCompSetup0.IDockPrint0 = "1" : posCompSetup0.IusePrinterOpt0 = "0"
+                   posCompSetup0.IDocketPort0 = "WD" : posCompSetup0.docketName0 = "Docket"
+                   before = SetupData.Pdfs()
+                   Ui.Dialogs.Enqueue(Sub(d) SetupData.ChoosePrinter(d, "Docket"))
+                   Ui.Click(f.printlastBut)
+                   Assert.Single(SetupData.NewPdfs(before, 1))
+                   loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()
