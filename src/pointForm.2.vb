@@ -19,6 +19,20 @@ Partial Public Class pointForm
 
     Public Sub New()
         InitializeComponent()
+        AddHandler Application.Idle, AddressOf EnableAfterDialog
+    End Sub
+
+    ''' <summary>
+    ''' ShowDialog disables the other forms, and Mono gives them back only when the dialog closes.
+    ''' These dialogs end with Hide, so once no dialog is showing the forms are enabled again.
+    ''' </summary>
+    Private Sub EnableAfterDialog(ByVal sender As Object, ByVal e As EventArgs)
+        For Each open As Form In Application.OpenForms
+            If open.Modal And open.Visible Then Exit Sub
+        Next
+        For Each open As Form In Application.OpenForms
+            If Not open.Enabled Then open.Enabled = True
+        Next
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

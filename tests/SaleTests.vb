@@ -94,6 +94,8 @@ Public Class SaleTests
                                           Ui.Click(keyEdit.okbut)
                                       End Sub)
                    Ui.Mouse(f.b1, MouseButtons.Right)
+                   Application.DoEvents()
+                   Assert.True(f.Enabled)
                    Assert.Equal("Bolts", f.b1.Text)
                    Loadhotkeys("hotkeys.fil", 0, hotln)
                    Assert.Equal("BOLT10", Trim(hotkey0(1).finddata0))
