@@ -316,6 +316,32 @@ Public Class SaleTests
     End Sub
 
     <Fact>
+    Public Sub PayingOnAccountSavesAnUnpaidInvoiceInTheBook()
+        Till.Start()
+        Ui.Run(Sub()
+                   Dim f = Till.Form
+                   f.scanBox.Text = "BOLT10"
+                   Ui.Key(f.scanBox, Keys.T)
+                   Ui.Key(f.scanBox, Keys.Return)
+                   Ui.Click(f.custBut)
+                   f.nameBox.Text = "Mrs Jones"
+                   Ui.Click(f.custdoneBut)
+                   Ui.Dialogs.Enqueue(Sub(u As Form) Ui.Click(CType(u, utilform).onActBut))
+                   Ui.Click(f.paywizBut)
+                   Assert.Equal(0, Val(PosTop0.total0))
+                   Dim found = False
+                   For record = 1 To CInt(FileLen(Path.Combine(Till.DataFolder, "Ainvtop.iv4")) / IvTopLn)
+                       loadInvoice("A", record)
+                       If Trim(IvTopRec0.name0) = "Mrs Jones" Then found = True : Exit For
+                   Next
+                   Assert.True(found)
+                   Assert.Equal("N", IvTopRec0.Stat0)
+                   Assert.Equal(1.1, Val(IvTopRec0.invTotal0))
+               End Sub)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
     Public Sub AbortingASaleReversesStockAndClearsTheScreen()
         Till.Start()
         Ui.Messages.Clear()
