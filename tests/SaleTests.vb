@@ -94,7 +94,7 @@ Public Class SaleTests
                                           Ui.Click(keyEdit.okbut)
                                       End Sub)
                    Ui.Mouse(f.b1, MouseButtons.Right)
-                   Application.DoEvents()
+                   Application.RaiseIdle(EventArgs.Empty)
                    Assert.True(f.Enabled)
                    Assert.Equal("Bolts", f.b1.Text)
                    Loadhotkeys("hotkeys.fil", 0, hotln)

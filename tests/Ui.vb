@@ -76,6 +76,8 @@ Public Module Ui
             Dim item As Action = Nothing
             If work.TryTake(item, 20) Then item()
             Application.DoEvents()
+            ' A program's own message loop tells the application when it goes idle.
+            If work.Count = 0 Then Application.RaiseIdle(EventArgs.Empty)
         Loop
     End Sub
 
