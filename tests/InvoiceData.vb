@@ -70,19 +70,9 @@ Friend Module InvoiceData
         Return shown
     End Function
 
-    ''' <summary>PDFs the CUPS stand-in has written so far.</summary>
-    Public Function Pdfs() As String()
-        Return Directory.GetFiles("/var/spool/cups-pdf/out", "*.pdf")
-    End Function
-
-    ''' <summary>Waits for count new PDFs past those seen before, and gives their text, oldest first.</summary>
+    ''' <summary>The text of the count new PDFs past those seen before, oldest first.</summary>
     Public Function NewPdfText(ByVal before As String(), ByVal count As Integer) As List(Of String)
-        Dim fresh As String() = {}
-        For wait As Integer = 1 To 60
-            fresh = Pdfs().Except(before).ToArray()
-            If fresh.Length >= count Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
+        Dim fresh As String() = NewPdfs(before, count)
         Threading.Thread.Sleep(500)
         Return fresh.OrderBy(Function(f) File.GetLastWriteTime(f)).Select(AddressOf PdfText).ToList()
     End Function

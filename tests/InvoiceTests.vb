@@ -235,4 +235,103 @@ Public Class InvoiceTests
         Assert.Equal("4", CustomerPoints())
         Assert.Empty(Ui.Messages)
     End Sub
+
+    ''' <summary>Messages other than the preview's one-time paper size question.</summary>
+    Private Shared Function Others() As List(Of String)
+        Return Ui.Messages.Where(Function(m) Not m.StartsWith("Paper Size set incorrectly")).ToList()
+    End Function
+
+    <Fact>
+    Public Sub RightClickShowsTheInvoiceInThePreview()
+        Till.Start()
+        Ui.Messages.Clear()
+        Dim shown As String = ""
+        Ui.Run(Sub()
+                   MakeInvoice("V", 1, "N", 2, "View Show", 25)
+                   InList(Sub(l)
+                              FindAll(l, "VIEW SHOW") : Tag(l, "V1")
+                              Later(Sub(f)
+                                        Dim v As viewform = DirectCast(f, viewform)
+                                        shown = Trim(IvTopRec0.name0) & " " & viewtype & " " & v.stylebut.Visible
+                                        Ui.Click(v.texitbut)
+                                    End Sub)
+                              Raise(l.Listall, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                          End Sub)
+               End Sub)
+        Assert.Equal("View Show " & Val(posCompSetup0.InvLayout0) & " True", shown)
+        Assert.Empty(Others())
+    End Sub
+
+    <Fact>
+    Public Sub ThePreviewZoomsPrintsViewsTheBackAndStepsOn()
+        Till.Start()
+        Ui.Messages.Clear()
+        Dim zoom As String = "", back As String = ""
+        Dim printed As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   MakeInvoice("V", 2, "N", 2, "View Print", 35)
+                   loadfiletext("poscondition.fil", "Goods remain ours until paid.", 1)
+                   InList(Sub(l)
+                              FindAll(l, "VIEW PRINT") : Tag(l, "V2")
+                              Later(Sub(f)
+                                        Dim v As viewform = DirectCast(f, viewform)
+                                        v.NumericUpDown1.Value = 50
+                                        zoom = v.PrintPreviewControl1.Zoom & " " & v.PrintPreviewControl1.Columns
+                                        Dim before = SetupData.Pdfs()
+                                        Ui.Click(v.printreportbut)
+                                        printed = NewPdfText(before, 1)
+                                        Ui.Answers.Enqueue(DialogResult.No)
+                                        Ui.Click(v.stylebut)
+                                        back = viewtype & " " & v.stylebut.Visible & " " & payoptPrn
+                                        v.NumericUpDown1.Value = 100
+                                        Ui.Click(v.nextBut)
+                                    End Sub)
+                              Ui.Click(l.showbut)
+                          End Sub)
+               End Sub)
+        Assert.Equal("0.5 2", zoom)
+        Assert.Contains(printed, Function(t) t.Contains("View Print"))
+        Assert.Equal("6 False 0", back)
+        Assert.Equal(1, nextinvshow)
+        nextinvshow = 0
+        Assert.Equal({"Print Conditions: Do you wish to Print Payment Details as well as Conditions of Sales."}, Others())
+    End Sub
+
+    <Fact>
+    Public Sub PrintTheListThroughThePrintChoice()
+        Till.Start()
+        Ui.Messages.Clear()
+        Dim printed As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   MakeInvoice("W", 1, "N", 2, "List Printing", 45)
+                   InList(Sub(l)
+                              FindAll(l, "LIST PRINTING")
+                              Ui.Dialogs.Enqueue(Sub(u) Ui.Click(DirectCast(u, utilform).Printbut))
+                              Dim before = SetupData.Pdfs()
+                              Ui.Click(l.printBut)
+                              printed = NewPdfText(before, 1)
+                          End Sub)
+               End Sub)
+        Assert.Contains(printed, Function(t) t.Contains("List Printing"))
+        Assert.Empty(Others())
+    End Sub
+
+    <Fact>
+    Public Sub A4LayoutsZeroToThreePrintTheInvoice()
+        Till.Start()
+        Ui.Messages.Clear()
+        Dim printed As List(Of String) = Nothing
+        Ui.Run(Sub()
+                   MakeInvoice("A", 1, "N", 2, "Layout Printing", 55)
+                   loadInvoice("A", 1)
+                   Dim before = SetupData.Pdfs()
+                   For layout As Integer = 0 To 3
+                       doctype = layout : copys = 1
+                       Point.My.MyProject.Forms.listForm.printtype(1)
+                   Next
+                   printed = NewPdfText(before, 4)
+               End Sub)
+        Assert.Equal(4, printed.Where(Function(t) t.Contains("Blue widget")).Count())
+        Assert.Empty(Others())
+    End Sub
 End Class
