@@ -24,14 +24,16 @@ Partial Public Class pointForm
 
     ''' <summary>
     ''' ShowDialog disables the other forms, and Mono gives them back only when the dialog closes.
-    ''' These dialogs end with Hide, so once no dialog is showing the forms are enabled again.
+    ''' These dialogs end with Hide, so the last dialog still showing is enabled again, and every
+    ''' form once none shows.
     ''' </summary>
     Private Sub EnableAfterDialog(ByVal sender As Object, ByVal e As EventArgs)
+        Dim topDialog As Form = Nothing
         For Each open As Form In Application.OpenForms
-            If open.Modal And open.Visible Then Exit Sub
+            If open.Modal And open.Visible Then topDialog = open
         Next
         For Each open As Form In Application.OpenForms
-            If Not open.Enabled Then open.Enabled = True
+            If (topDialog Is Nothing Or open Is topDialog) And Not open.Enabled Then open.Enabled = True
         Next
     End Sub
 

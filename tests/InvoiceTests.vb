@@ -12,9 +12,6 @@ Public Class InvoiceTests
                       If f.Visible Then Ui.Click(DirectCast(f, listForm).exitbut)
                   End Try
               End Sub)
-        ' Mono leaves a form disabled that was hidden while another form was modal (the sale
-        ' screen's payment box after the list hands an invoice back); Windows does not.
-        Point.My.MyProject.Forms.listForm.Enabled = True
         Ui.Click(Till.Form.listInvBut)
     End Sub
 

@@ -13,9 +13,6 @@ Public Class SetupTests
         ' raises are answered in turn.
         Ui.Dialogs.Enqueue(Sub(f) f.BeginInvoke(New Action(Sub() Guarded(f, Sub() body(CType(f, setupform)), failure))))
         Ui.Key(Till.Form, Keys.F8)
-        ' Mono leaves a form disabled after a modal box shown over it (utilform, a print), and a
-        ' disabled form can't be shown again; Windows re-enables it (see the report).
-        Point.My.MyProject.Forms.setupform.Enabled = True
         If failure IsNot Nothing Then Throw New Exception("In setup: " & failure.Message, failure)
         Assert.False(Point.My.MyProject.Forms.setupform.Visible)
     End Sub
