@@ -13,9 +13,6 @@ Public Class SetupTests
         ' raises are answered in turn.
         Ui.Dialogs.Enqueue(Sub(f) f.BeginInvoke(New Action(Sub() Guarded(f, Sub() body(CType(f, setupform)), failure))))
         Ui.Key(Till.Form, Keys.F8)
-        ' Mono leaves a form disabled after a modal box shown over it (utilform, a print), and a
-        ' disabled form can't be shown again; Windows re-enables it (see the report).
-        Point.My.MyProject.Forms.setupform.Enabled = True
         If failure IsNot Nothing Then Throw New Exception("In setup: " & failure.Message, failure)
         Assert.False(Point.My.MyProject.Forms.setupform.Visible)
     End Sub
@@ -241,10 +238,50 @@ Public Class SetupTests
                                Assert.Equal(2, DayTaketop)
                                Assert.Equal(110, Val(DayTakeAy0(0).total0))
                                Assert.Equal(50, Val(DayTakeAy0(1).card10))
+                               ' No = view, Yes = all: the preview shows the report; its own exit closes it.
+                               Ui.Answers.Enqueue(DialogResult.No) : Ui.Answers.Enqueue(DialogResult.Yes)
+                               Dim pages = 0
+                               Dim report = Point.My.MyProject.Forms.viewform.totalreport
+                               Dim count As Drawing.Printing.PrintPageEventHandler = Sub(o, e) pages += 1
+                               AddHandler report.PrintPage, count
+                               ' The preview's Load asks about the paper (a box with its own loop), so the exit
+                               ' waits on a timer until that box is gone and the report has drawn.
+                               Dim wait As New Timer With {.Interval = 100}
+                               Dim ticks = 0
+                               AddHandler wait.Tick, Sub()
+                                                         ticks += 1
+                                                         If ticks < 100 AndAlso (pages = 0 OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name.Contains("MessageBox"))) Then Return
+                                                         wait.Stop()
+                                                         Ui.Click(Point.My.MyProject.Forms.viewform.texitbut)
+                                                     End Sub
+                               Ui.Dialogs.Enqueue(Sub(d) wait.Start())
+                               Ui.Click(s.viewdaytakeBut)
+                               RemoveHandler report.PrintPage, count : wait.Dispose()
+                               Assert.Equal(14, viewtype)
+                               Assert.True(pages > 0)
+                               Assert.False(Point.My.MyProject.Forms.viewform.Visible)
                                Ui.Click(s.okBut)
                            End Sub)
                    Assert.Single(SetupData.NewPdfs(before, 1))
                    Assert.True(File.Exists("DayTake1.pos"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintBackOfPage()
+        Within(Sub()
+                   Dim before = SetupData.Pdfs()
+                   InSetup(Sub(s)
+                               Ui.Click(s.invSetupBut)
+                               ' Yes = payment details too, one copy, then Print on the choice panel.
+                               Ui.Answers.Enqueue(DialogResult.Yes)
+                               Ui.Dialogs.Enqueue(Sub(d) d.DialogResult = DialogResult.OK)
+                               Ui.Dialogs.Enqueue(Sub(d) Ui.Click(CType(d, utilform).Printbut))
+                               Ui.Click(s.BackPrnBut)
+                               Assert.Equal(6, doctype)
+                               Ui.Click(s.okBut)
+                           End Sub)
+                   Assert.Single(SetupData.NewPdfs(before, 1))
                End Sub)
     End Sub
 
