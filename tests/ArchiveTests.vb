@@ -72,4 +72,107 @@ Public Class ArchiveTests
                End Sub)
         Assert.Empty(Ui.Messages)
     End Sub
+
+    ''' <summary>Highlights and focuses the list row of one invoice, as a click does.</summary>
+    Private Sub Pick(ByVal inv As String)
+        Dim row = Enumerable.Range(0, Arc.archall.Items.Count).First(Function(i) Arc.archall.Items(i).SubItems(1).Text = inv)
+        Arc.archall.SelectedIndices.Clear()
+        Arc.archall.Items(row).Selected = True
+        Arc.archall.FocusedItem = Arc.archall.Items(row)
+    End Sub
+
+    <Fact>
+    Public Sub FindsInvoicesByTextAndByPartNumber()
+        Till.Start()
+        Ui.Run(Sub()
+                   OpenArchive()
+                   Ui.Click(Arc.OkTopBut)
+                   Assert.True(Arc.IvfindPanel.Visible)
+                   Arc.findBox.Text = "Smith"
+                   Ui.Click(Arc.AllActBut)
+                   Ui.Click(Arc.ExitarchSetupBut)
+                   Assert.Equal("A00502", Invoices())
+                   Ui.Click(Arc.exitbut)
+                   Ui.Dialogs.Enqueue(Sub(f)
+                                          f.Controls.OfType(Of TextBox)().Concat(f.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of TextBox)())).First().Text = "BOLT10"
+                                          f.DialogResult = DialogResult.OK
+                                      End Sub)
+                   Ui.Click(Arc.PartsFindBut)
+                   Assert.Equal("A00501 A00502", String.Join(" ", Invoices().Split(" "c).OrderBy(Function(x) x)))
+                   CloseArchive()
+               End Sub)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub ShowsAnArchivedSaleInTheViewer()
+        Till.Start()
+        Dim shown As String = Nothing
+        Ui.Run(Sub()
+                   OpenArchive()
+                   Pick("A00503")
+                   Dim view As Action(Of Form) = Nothing
+                   ' The preview's own printing box may come first; it closes itself.
+                   view = Sub(f)
+                              Dim v = TryCast(f, viewform)
+                              If v Is Nothing Then Ui.Dialogs.Enqueue(view) : Return
+                              shown = PosTop0.invoiceNo0.Trim() & " " & posBot0.posItem0(0).partnum0.Trim() & " " & posBot0.posItem0(79).partnum0.Trim() & " " & (v.PrintPreviewControl1.Document IsNot Nothing)
+                              ' Closed once the preview's printing box is done with.
+                              Dim later As New Timer With {.Interval = 500}
+                              AddHandler later.Tick, Sub()
+                                                         later.Stop()
+                                                         Ui.Click(v.texitbut)
+                                                     End Sub
+                              later.Start()
+                          End Sub
+                   Ui.Dialogs.Enqueue(view)
+                   ' The viewer's first load asks to set the stand-in printer's paper to A4: No.
+                   Ui.Answers.Enqueue(DialogResult.No)
+                   Ui.Click(Arc.showbut)
+                   Assert.True(Arc.Visible)
+                   CloseArchive()
+               End Sub)
+        Assert.Equal("A00503 NUT10 NUT10 True", shown)
+        Assert.Equal("", PosTop0.invoiceNo0.Trim())
+        Assert.All(Ui.Messages, Sub(m) Assert.StartsWith("Paper Size set incorrectly", m))
+    End Sub
+
+    <Fact>
+    Public Sub PrintsTheArchiveListWithTotals()
+        Till.Start()
+        Dim before = InvoiceData.Pdfs()
+        Ui.Run(Sub()
+                   OpenArchive()
+                   Ui.Click(Arc.printBut)
+                   CloseArchive()
+               End Sub)
+        ' Other runs may print to the same stand-in; ours is the one that lists A00501.
+        Dim text As String = Nothing
+        For wait As Integer = 1 To 20
+            text = InvoiceData.NewPdfText(before, 1).FirstOrDefault(Function(t) t.Contains("A00501"))
+            If text IsNot Nothing Then Exit For
+        Next
+        Assert.NotNull(text)
+        Assert.Contains("A00503", text)
+        Assert.Contains("Number of Invoice Transactions = 3", text)
+        Assert.Contains("Average $ total per Invoice = $45.10", text)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub SalesHistoryListsTheItemsSoldWithTotals()
+        Till.Start()
+        Ui.Run(Sub()
+                   Dim sales = Point.My.MyProject.Forms.salesForm
+                   OpenArchive()
+                   Ui.Click(Arc.salesbut)
+                   Assert.True(sales.Visible, String.Join("|", Ui.Messages))
+                   Assert.False(Arc.Visible)
+                   Assert.Equal("84 $135.30", sales.countLabel.Text & " " & sales.totLabel.Text)
+                   Ui.Click(sales.exitbut)
+                   Assert.False(sales.Visible)
+                   CloseArchive()
+               End Sub)
+        Assert.Empty(Ui.Messages)
+    End Sub
 End Class
