@@ -140,7 +140,7 @@ Public Class ArchiveTests
     <Fact>
     Public Sub PrintsTheArchiveListWithTotals()
         Till.Start()
-        Dim before = InvoiceData.Pdfs()
+        Dim before = SetupData.Pdfs()
         Ui.Run(Sub()
                    OpenArchive()
                    Ui.Click(Arc.printBut)
