@@ -32,10 +32,6 @@ Public Class ArchiveTests
         Assert.True(Till.Form.Visible)
     End Sub
 
-    Private Shared Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {args})
-        Application.DoEvents()
-    End Sub
 
     Private Shared Sub Release(ByVal button As Control)
         Raise(button, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))

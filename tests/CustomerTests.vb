@@ -20,10 +20,6 @@ Public Class CustomerTests
                                                   End Sub))
     End Sub
 
-    Private Shared Sub Raise(ByVal target As Control, ByVal name As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {args})
-        Application.DoEvents()
-    End Sub
 
     ''' <summary>Lets custForm's Timer1 fill the detail boxes.</summary>
     Private Sub Settle()

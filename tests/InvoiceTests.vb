@@ -42,10 +42,6 @@ Public Class InvoiceTests
         Next
     End Sub
 
-    Private Shared Sub Raise(ByVal target As Control, ByVal name As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-        Application.DoEvents()
-    End Sub
 
     <Fact>
     Public Sub QuickListsShowUnpaidPaidLaybyAndAll()

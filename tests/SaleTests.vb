@@ -2,6 +2,13 @@ Imports Point.PointModule
 Imports Point.rwmod
 
 Public Class SaleTests
+    ''' <summary>Types a part number into the scan box and presses Enter, as a scanner does.</summary>
+    Private Shared Sub Scan(ByVal part As String)
+        Till.Form.scanBox.Text = part
+        Ui.Key(Till.Form.scanBox, Keys.T)
+        Ui.Key(Till.Form.scanBox, Keys.Return)
+    End Sub
+
     <Fact>
     Public Sub ScanningAPartSellsItAndAdjustsStock()
         Till.Start()
@@ -10,9 +17,7 @@ Public Class SaleTests
                    Dim f = Till.Form
                    loadone("Stock.Pbf", 0, 1, 1, 416)
                    Dim before = CInt(Val(partrec0.Stock0))
-                   f.scanBox.Text = "BOLT10"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("BOLT10")
                    Assert.Equal("BOLT10", Trim(posBot0.posItem0(0).partnum0))
                    Assert.Equal("BOLT10", Trim(f.partBox1.Text))
                    Assert.Equal(1.1, Val(PosTop0.total0))
@@ -32,9 +37,7 @@ Public Class SaleTests
         Ui.Messages.Clear()
         Ui.Run(Sub()
                    Dim f = Till.Form
-                   f.scanBox.Text = "BOLT10"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("BOLT10")
                    Ui.Dialogs.Enqueue(Sub(u As Form)
                                           Dim pad = CType(u, utilform)
                                           pad.TextBox.Text = "5.00"
@@ -57,9 +60,7 @@ Public Class SaleTests
         Ui.Messages.Clear()
         Ui.Run(Sub()
                    Dim f = Till.Form
-                   f.scanBox.Text = "NUT10"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("NUT10")
                    PosTop0.Name0 = "Mrs Jones"
                    Dim held As String() = Nothing
                    Ui.Dialogs.Enqueue(Sub(hold As Form)
@@ -163,9 +164,7 @@ Public Class SaleTests
                    loadone("Stock.Pbf", 0, 1, 1, 416)
                    Dim bolts = CInt(Val(partrec0.Stock0))
                    For Each part In {"BOLT10", "NUT10"}
-                       f.scanBox.Text = part
-                       Ui.Key(f.scanBox, Keys.T)
-                       Ui.Key(f.scanBox, Keys.Return)
+                       Scan(part)
                    Next
                    Ui.Click(f.editBut)
                    Ui.Raise(f.QtyBox1, "OnEnter", EventArgs.Empty)
@@ -195,9 +194,7 @@ Public Class SaleTests
                    loadone("Stock.Pbf", 0, 3, 1, 416)
                    partrec0.Trade0 = "1.80"
                    saveone("Stock.Pbf", 0, 3, 1, 416)
-                   f.scanBox.Text = "AXLE5"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("AXLE5")
                    Assert.Equal(2.2, Val(PosTop0.total0))
                    Ui.Click(f.custBut)
                    Ui.Answers.Enqueue(DialogResult.Yes)
@@ -218,9 +215,7 @@ Public Class SaleTests
         Ui.Messages.Clear()
         Ui.Run(Sub()
                    Dim f = Till.Form
-                   f.scanBox.Text = "AXLE5"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("AXLE5")
                    For Each entry In {"3.00", "10"}
                        Dim typed = entry
                        Ui.Dialogs.Enqueue(Sub(pad As Form)
@@ -275,9 +270,7 @@ Public Class SaleTests
         Ui.Messages.Clear()
         Ui.Run(Sub()
                    Dim f = Till.Form
-                   f.scanBox.Text = "NUT10"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("NUT10")
                    PosTop0.loadedInv0 = "0"
                    Ui.Answers.Enqueue(DialogResult.No)
                    Ui.Click(f.texitbut)
@@ -297,9 +290,7 @@ Public Class SaleTests
         Till.Start()
         Ui.Run(Sub()
                    Dim f = Till.Form
-                   f.scanBox.Text = "BOLT10"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("BOLT10")
                    Ui.Dialogs.Enqueue(Sub(pad As Form) Ui.Click(CType(pad, utilform).okBut))
                    Ui.Click(f.PayCashBut)
                    Dim before = SetupData.Pdfs()
@@ -320,9 +311,7 @@ Public Class SaleTests
         Till.Start()
         Ui.Run(Sub()
                    Dim f = Till.Form
-                   f.scanBox.Text = "BOLT10"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("BOLT10")
                    Ui.Click(f.custBut)
                    f.nameBox.Text = "Mrs Jones"
                    Ui.Click(f.custdoneBut)
@@ -347,9 +336,7 @@ Public Class SaleTests
         Ui.Messages.Clear()
         Ui.Run(Sub()
                    Dim f = Till.Form
-                   f.scanBox.Text = "NUT10"
-                   Ui.Key(f.scanBox, Keys.T)
-                   Ui.Key(f.scanBox, Keys.Return)
+                   Scan("NUT10")
                    loadone("Stock.Pbf", 0, 2, 1, 416)
                    Dim sold = CInt(Val(partrec0.Stock0))
                    PosTop0.loadedInv0 = "0"

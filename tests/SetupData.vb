@@ -48,12 +48,6 @@ Public Module SetupData
         saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
     End Sub
 
-    ''' <summary>Leaves a control, as moving the focus away does.</summary>
-    Public Sub Leave(ByVal target As Control)
-        target.GetType().GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Answers a print dialog with the named printer.</summary>
     Public Sub ChoosePrinter(ByVal dialog As Form, ByVal name As String)
         For Each box In All(dialog).OfType(Of ComboBox)()

@@ -44,27 +44,23 @@ Public Module Ui
 
     ''' <summary>Clicks a control through its own OnClick, as a user's click does.</summary>
     Public Sub Click(ByVal target As Control)
-        target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {EventArgs.Empty})
-        Application.DoEvents()
+        Raise(target, "OnClick", EventArgs.Empty)
     End Sub
 
     ''' <summary>Presses a key on a control through its own OnKeyDown and OnKeyUp.</summary>
     Public Sub Key(ByVal target As Control, ByVal keyData As Keys)
-        For Each name As String In {"OnKeyDown", "OnKeyUp"}
-            target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New KeyEventArgs(keyData)})
-        Next
-        Application.DoEvents()
+        Raise(target, "OnKeyDown", New KeyEventArgs(keyData))
+        Raise(target, "OnKeyUp", New KeyEventArgs(keyData))
     End Sub
 
     ''' <summary>Presses a mouse button on a control through its own OnMouseDown.</summary>
     Public Sub Mouse(ByVal target As Control, ByVal button As MouseButtons)
-        target.GetType().GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {New MouseEventArgs(button, 1, 5, 5, 0)})
-        Application.DoEvents()
+        Raise(target, "OnMouseDown", New MouseEventArgs(button, 1, 5, 5, 0))
     End Sub
 
     ''' <summary>Raises a control's event through its own On... method, e.g. OnColumnClick.</summary>
     Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs)
-        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, New Object() {args})
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
         Application.DoEvents()
     End Sub
 
