@@ -10,12 +10,12 @@ Partial Public Class Payform
         If catnum > 150 Or catnum < 101 Then catnum = 101
         posCompSetup0.incat0 = CStr(catnum)
         posCompSetup0.inbank0 = CStr(banknum)
-        Dim h As String = "posSetup" & computer & ".fil"
+        Dim sourceFile As String = "posSetup" & computer & ".fil"
         Dim selectc As Integer = 0
         Dim top = 1
         ' The setup is saved before the checks below, so the category and bank are kept even when
         ' the payment is refused.
-        saveone(h, selectc, top, 17, compsetupln)
+        saveone(sourceFile, selectc, top, 17, compsetupln)
         If Val(amtbox.Text) = 0 Then
             MsgBox(" You can not continue without an Amount ")
             amtbox.Focus()

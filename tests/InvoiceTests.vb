@@ -192,7 +192,7 @@ Public Class InvoiceTests
         Assert.Equal({"Point:  Creation Date was reset to 2024-01"}, Ui.Messages.Select(Function(m) m.Trim()))
     End Sub
 
-    <Fact(Skip:="Hangs: the Payform okbut / catsuppform path is not yet answered under the test's dialogs")>
+    <Fact>
     Public Sub PayAsOneWithChosenCategoryAndBankMarksEachInvoicePaid()
         Till.Start()
         Ui.Messages.Clear()
@@ -208,7 +208,6 @@ Public Class InvoiceTests
                                                      Later(Sub(c)
                                                                             Dim cats As ListView = DirectCast(c, catsuppform).listcats
                                                                             Dim row = Enumerable.Range(0, 50).FirstOrDefault(Function(n) cats.Items(n).Text.Trim() = "102")
-                                                                            Ui.Messages.Add("cat row " & row & " " & cats.Items(row).Text)
                                                                             cats.Items(row).Focused = True : cats.Items(row).Selected = True
                                                                             Ui.Key(cats, Keys.Enter)
                                                                         End Sub)
@@ -224,7 +223,7 @@ Public Class InvoiceTests
         loadInvoice("O", 1)
         Assert.StartsWith("*FULLY PAID*", ivlist0(2).partnum0)
         Dim line = LedgerLines("O1").Single()
-        Assert.Equal("102 02 CHEQUE 00000100.00 202404", line.cat0 & " " & line.BANK0 & " " & Trim(line.chk0) & " " & line.RecTot0 & " " & line.crdate0)
+        Assert.Equal("102 02 CHEQUE 00000100.00 202404", line.cat0 & " " & line.BANK0 & " " & Trim(line.chk0) & " " & Trim(line.RecTot0) & " " & line.crdate0)
         Assert.Equal("4", CustomerPoints())
         Assert.Empty(Ui.Messages)
     End Sub

@@ -36,7 +36,7 @@ Public Module Ui
                          End Try
                      End Sub)
             If Not done.Wait(TimeSpan.FromMinutes(1)) Then
-                Throw New TimeoutException("The form did not come back; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & If(f.Visible, " visible", "") & If(f.Enabled, "", " disabled") & If(f.Modal, " modal", ""))))
+                Throw New TimeoutException("The form did not come back; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & If(f.Visible, " visible", "") & If(f.Enabled, "", " disabled") & If(f.Modal, " modal", ""))) & "; messages: " & String.Join(" | ", Messages))
             End If
         End Using
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
