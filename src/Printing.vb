@@ -42,6 +42,16 @@ Module Printing
 
         myFont = New Font(PFontName, CSng(PFontSize), PrintFontStyle)
         myBrush = New SolidBrush(PForeColor)
+        ' Mono's PostScript printer page (the one without clip bounds) places and sizes text in
+        ' points while it draws lines in hundredths of an inch, so text goes there in points
+        ' scaled by 0.72, a hundredth of an inch.
+        Dim onPostScript As Boolean = TypeOf PrintArgs Is PrintPageEventArgs AndAlso PrintArgs.Graphics.VisibleClipBounds.IsEmpty
+        Dim pageState As Object = Nothing
+        If onPostScript Then
+            pageState = PrintArgs.Graphics.Save()
+            PrintArgs.Graphics.PageUnit = GraphicsUnit.Point
+            PrintArgs.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
 
         If leftalign Then
             PrintArgs.Graphics.DrawString(rub, myFont, myBrush, x + alinex, y + aliney)
@@ -56,6 +66,7 @@ Module Printing
                 PrintArgs.Graphics.DrawString(rub, myFont, myBrush, (x + alinex) - measure.CreateGraphics.MeasureString(rub, myFont).Width, y + aliney)
             End If
         End If
+        If onPostScript Then PrintArgs.Graphics.Restore(pageState)
 
         Exit Sub
 oops:
