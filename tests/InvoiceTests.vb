@@ -323,7 +323,7 @@ Public Class InvoiceTests
                    Next
                    printed = NewPdfText(before, 4)
                End Sub)
-        Assert.Equal(4, printed.Where(Function(t) t.Contains("Blue widget")).Count())
+        Assert.Equal(4, printed.Where(Function(t) t.Contains("Blue widget") AndAlso t.Contains("$55.00")).Count())
         Assert.Empty(Others())
     End Sub
 End Class
