@@ -25,15 +25,23 @@ Partial Public Class pointForm
     ''' <summary>
     ''' ShowDialog disables the other forms, and Mono gives them back only when the dialog closes.
     ''' These dialogs end with Hide, so the last dialog still showing is enabled again, and every
-    ''' form once none shows.
+    ''' form once none shows. Mono drops a dialog from Application.OpenForms when its ShowDialog
+    ''' ends, so every form seen open is kept here, and the dialogs in the order they showed. It
+    ''' runs when the program goes idle and when a form seen shows or hides, so the code after a
+    ''' ShowDialog finds its own form enabled.
     ''' </summary>
+    Private ReadOnly seenForms As New List(Of Form)
+    Private ReadOnly shownDialogs As New List(Of Form)
+
     Private Sub EnableAfterDialog(ByVal sender As Object, ByVal e As EventArgs)
-        Dim topDialog As Form = Nothing
         For Each open As Form In Application.OpenForms
-            If open.Modal And open.Visible Then topDialog = open
+            If Not seenForms.Contains(open) Then seenForms.Add(open) : AddHandler open.VisibleChanged, AddressOf EnableAfterDialog
+            If open.Modal And open.Visible And Not shownDialogs.Contains(open) Then shownDialogs.Add(open)
         Next
-        For Each open As Form In Application.OpenForms
-            If (topDialog Is Nothing Or open Is topDialog) And Not open.Enabled Then open.Enabled = True
+        shownDialogs.RemoveAll(Function(dialog) Not dialog.Visible)
+        Dim topDialog As Form = shownDialogs.LastOrDefault()
+        For Each open As Form In seenForms
+            If (topDialog Is Nothing Or open Is topDialog) And Not open.Enabled And Not open.IsDisposed Then open.Enabled = True
         Next
     End Sub
 

@@ -1,7 +1,8 @@
 ' Stand-in for C1.Win.C1Spell (C1Spell and BadWordDialogEnum), which can't be had here. It hands
 ' the checking on to WeCantSpell.Hunspell with Debian's en_AU dictionary (hunspell-en-au) plus
 ' the words of CustomDictFiles, and shows each unknown word in a small dialog where the user
-' changes it, ignores it or cancels.
+' changes it, ignores it or cancels; a box checked as the user types shows its text in UnderlineColor
+' while it holds an unknown word.
 Imports System.ComponentModel
 Imports System.Drawing
 Imports System.IO
@@ -44,17 +45,21 @@ Namespace C1.Win.C1Spell
         Private cancelled As Boolean
         Private words As WordList
         Private ReadOnly ownWords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
-        Private ReadOnly typingBoxes As New HashSet(Of Control)
+        Private ReadOnly typingBoxes As New Dictionary(Of Control, Color)
 
-        ''' <summary>Checks the words of a box each time the user leaves it.</summary>
+        ''' <summary>Checks a box as the user types: its text shows in UnderlineColor while it holds an unknown word.</summary>
         Public Sub CheckTyping(ByVal box As Control)
-            If typingBoxes.Add(box) Then AddHandler box.Leave, AddressOf TypingBox_Leave
+            If typingBoxes.ContainsKey(box) Then Return
+            typingBoxes(box) = box.ForeColor
+            AddHandler box.TextChanged, AddressOf TypingBox_TextChanged
+            TypingBox_TextChanged(box, EventArgs.Empty)
         End Sub
 
-        Private Sub TypingBox_Leave(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub TypingBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
             Dim box As Control = CType(sender, Control)
-            Dim checkedText As String = CheckString(box.Text, BadWordDialogEnum.WantToChangeAlways)
-            If Not cancelled AndAlso checkedText <> box.Text Then box.Text = checkedText
+            If words Is Nothing Then LoadWords()
+            Dim unknown As Boolean = Regex.Matches(box.Text, "[A-Za-z][A-Za-z0-9']*").Cast(Of Match)().Any(Function(m) Not IsKnown(m.Value.TrimEnd("'"c)))
+            box.ForeColor = If(unknown, UnderlineColor, typingBoxes(box))
         End Sub
 
         ''' <summary>Shows each unknown word of text and returns the text with the user's changes.</summary>
