@@ -95,6 +95,13 @@ Public Class ArchiveTests
                                       End Sub)
                    Ui.Click(Arc.PartsFindBut)
                    Assert.Equal("A00501 A00502", String.Join(" ", Invoices().Split(" "c).OrderBy(Function(x) x)))
+                   Ui.Click(Arc.exitbut)
+                   Ui.Dialogs.Enqueue(Sub(f)
+                                          custrecnum = 2
+                                          f.Hide()
+                                      End Sub)
+                   Ui.Click(Arc.OneActBut)
+                   Assert.Equal("Find Mode in Account 2: A00502", Arc.toplabel.Text & ": " & Invoices())
                    CloseArchive()
                End Sub)
         Assert.Empty(Ui.Messages)
