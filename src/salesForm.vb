@@ -370,8 +370,7 @@ Public Class salesForm
         If archtype = 4 Then
             e.Item.SubItems.Add(Format(Val(temp0(e.ItemIndex + 1).Retail0), "c"))
         Else
-            ' Outside collate mode Retail0 is shown as stored. The printout reads it as an
-            ' eight-character date.
+            ' Outside collate mode Retail0 holds the sale's invoice number.
             e.Item.SubItems.Add(temp0(e.ItemIndex + 1).Retail0)
         End If
     End Sub
@@ -731,9 +730,9 @@ again:  K = 0
             Temp = "Profit $"
             PrintText(e, Temp, 705, T)
         Else
-            Temp = "Invoice"
+            Temp = "Sale No."
             PrintText(e, Temp, 630, T)
-            Temp = "Date"
+            Temp = "Invoice"
             PrintText(e, Temp, 710, T)
         End If
         T = T + 20
@@ -869,8 +868,7 @@ L1:
             Dim InvNo As Double = Val(temp0(AC).posInvRecnum0)
             Temp = InvNo.ToString
             PrintText(e, Temp, 673, T, False)
-            ' Characters 7-8, 5-6 and 1-4 of Retail0 are printed in that order, joined by dashes.
-            Temp = Mid(temp0(AC).Retail0, 7, 2) & "-" & Mid(temp0(AC).Retail0, 5, 2) & "-" & Mid(temp0(AC).Retail0, 1, 4)
+            Temp = Trim(temp0(AC).Retail0)
             PrintText(e, Temp, 695, T, True)
         End If
         T = T + 13

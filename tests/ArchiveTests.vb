@@ -165,6 +165,7 @@ Public Class ArchiveTests
     <Fact>
     Public Sub SalesHistoryListsTheItemsSoldWithTotals()
         Till.Start()
+        Dim printed As List(Of String) = Nothing
         Ui.Run(Sub()
                    Dim sales = Point.My.MyProject.Forms.salesForm
                    OpenArchive()
@@ -172,10 +173,16 @@ Public Class ArchiveTests
                    Assert.True(sales.Visible, String.Join("|", Ui.Messages))
                    Assert.False(Arc.Visible)
                    Assert.Equal("84 $135.30", sales.countLabel.Text & " " & sales.totLabel.Text)
+                   Dim before = SetupData.Pdfs()
+                   Ui.Dialogs.Enqueue(Sub(u) Ui.Click(CType(u, utilform).Printbut))
+                   Ui.Click(sales.printBut)
+                   printed = InvoiceData.NewPdfText(before, 1)
                    Ui.Click(sales.exitbut)
                    Assert.False(sales.Visible)
                    CloseArchive()
                End Sub)
+        Assert.Matches("Sale No\.\s+Invoice", printed.Single())
+        Assert.Matches("\$8\.80\s+1\s+A00501", printed.Single())
         Assert.Empty(Ui.Messages)
     End Sub
 End Class
