@@ -6,10 +6,6 @@ Partial Public Class ArcForm
 
     Private Sub archForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = CurDir() + "\ POS - " + bizName
-        monthLabel.Text = aMonth.ToString("00") + "-" + aYear.ToString("0000")
-        dayLabel.Text = aDay.ToString("00")
-        If aDay = 0 Then dayLabel.Text = "All"
-        TillBox.Text = atill.ToString
         salesCombo.Items.Clear()
         For I = 1 To 50
             salesCombo.Items.Add(User0(I).userNum0 + " - " + User0(I).username0)
@@ -35,6 +31,10 @@ Partial Public Class ArcForm
         ' This also fires when the form hides; only showing it, or the direct calls from the exit
         ' buttons, reloads the list.
         If Not Visible Then Exit Sub
+        monthLabel.Text = aMonth.ToString("00") + "-" + aYear.ToString("0000")
+        dayLabel.Text = aDay.ToString("00")
+        If aDay = 0 Then dayLabel.Text = "All"
+        TillBox.Text = atill.ToString
         archPanel.Enabled = True
         totalPanel.Visible = True
         '8 Feb MONEY

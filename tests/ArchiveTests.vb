@@ -65,6 +65,11 @@ Public Class ArchiveTests
                    Ui.Click(Arc.AllBut) : Release(Arc.AllBut)
                    Assert.Equal("3", Arc.countLabel.Text)
                    CloseArchive()
+                   Ui.Dialogs.Enqueue(Sub(f) Ui.Click(CType(f, listForm).exitbut))
+                   Ui.Click(Till.Form.listInvBut)
+                   Ui.Click(Till.Form.ArchiveBut)
+                   Assert.Equal(datemonth0 & "-" & dateyear0 & " " & dateday0 & " " & computer, Arc.monthLabel.Text & " " & Arc.dayLabel.Text & " " & Arc.TillBox.Text)
+                   CloseArchive()
                End Sub)
         Assert.Empty(Ui.Messages)
     End Sub
