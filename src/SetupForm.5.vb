@@ -128,6 +128,9 @@ Startagain:
             ' Text that Val cannot read gives 0.
             alinex = Val(posCompSetup0.LEFTaline0) * 3.935
             aliney = Val(posCompSetup0.TOPaline0) * 3.935
+            ' A docket print or test leaves PrintDocument1 on the docket printer; A4 goes to the
+            ' default printer.
+            PrintDocument1.PrinterSettings.PrinterName = New PrinterSettings().PrinterName
             Dim y As Integer
             For y = 1 To copys
                 J = 0 : I = 0

@@ -68,6 +68,14 @@ Public Module SetupData
         Return If(Directory.Exists(folder), Directory.GetFiles(folder, "*.pdf", SearchOption.AllDirectories), New String() {})
     End Function
 
+    ''' <summary>The CUPS queue that printed a PDF of the stand-in, from its job number.</summary>
+    Public Function Queue(ByVal pdf As String) As String
+        Dim job = Text.RegularExpressions.Regex.Match(pdf, "job_(\d+)\.pdf$").Groups(1).Value
+        Dim run As Process = Process.Start(New ProcessStartInfo("lpstat", "-W completed -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim line = run.StandardOutput.ReadToEnd().Split(ChrW(10)).First(Function(l) l.Split(" "c)(0).EndsWith("-" & job))
+        Return line.Substring(0, line.IndexOf("-"c))
+    End Function
+
     ''' <summary>Waits for CUPS to write count more PDFs than before, and gives the new ones.</summary>
     Public Function NewPdfs(ByVal before As String(), ByVal count As Integer) As String()
         Dim added As String() = {}

@@ -221,7 +221,8 @@ Public Class SetupTests
                                Assert.Equal("42.00", s.TextBox15.Text)
                                Ui.Click(s.okBut)
                            End Sub)
-                   Assert.Equal(2, SetupData.NewPdfs(before, 2).Length)
+                   Dim printed = SetupData.NewPdfs(before, 2).OrderBy(Function(f) File.GetLastWriteTime(f))
+                   Assert.Equal({"Docket", "A4"}, printed.Select(AddressOf SetupData.Queue))
                End Sub)
     End Sub
 
