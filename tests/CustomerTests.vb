@@ -285,11 +285,9 @@ Public Class CustomerTests
                                   Ui.Dialogs.Enqueue(AddressOf ChangeWord)
                                   d.notesbox.Text = "Prefers emial."
                                   Ui.Click(d.spellnoteBut)
-                                  Ui.Dialogs.Enqueue(AddressOf ChangeWord)
                                   Raise(d.memoBox, "OnEnter", EventArgs.Empty)
                                   d.memoBox.Text = "Ring teh shop"
-                                  Raise(d.memoBox, "OnLeave", EventArgs.Empty)
-                                  seen.Add(d.notesbox.Text & " " & d.memoBox.Text)
+                                  seen.Add(d.notesbox.Text & " " & (d.memoBox.ForeColor = d.C1Spell1.UnderlineColor))
                                   Raise(d.phbox, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
                                   Ui.Answers.Enqueue(DialogResult.Yes)
                                   Ui.Click(d.texitbut)
@@ -302,7 +300,7 @@ Public Class CustomerTests
                    Ui.Click(Till.Form.CustListBut)
                End Sub)
         Finish()
-        Assert.Equal({"0353 111 222 ", "/12 High St/Ballarat", today & " " & today, "Geelong 3220", "741", "Prefers email. Ring the shop"}, seen.ToArray())
+        Assert.Equal({"0353 111 222 ", "/12 High St/Ballarat", today & " " & today, "Geelong 3220", "741", "Prefers email. True"}, seen.ToArray())
         Assert.Equal({"NOW LINKED: THIS ACCOUNT IS LINKED TO :" & vbCr & "Jones Plumbing " & vbCr & vbCr & "4 Moor Rd" & vbCr & "Geelong 3220",
                       "SUPPLIER LINK: The Customer you have linked to is not a valid supplier",
                       "Point: No Phone Dialing Setups found" & vbCr & "Check Setups in Phone Book",
