@@ -26,21 +26,19 @@ Partial Public Class pointForm
     ''' ShowDialog disables the other forms, and Mono gives them back only when the dialog closes.
     ''' These dialogs end with Hide, so the last dialog still showing is enabled again, and every
     ''' form once none shows. Mono drops a dialog from Application.OpenForms when its ShowDialog
-    ''' ends, so every form seen open is kept here, and the dialogs in the order they showed. It
-    ''' runs when the program goes idle and when a form seen shows or hides, so the code after a
-    ''' ShowDialog finds its own form enabled.
+    ''' ends, so every form seen open is kept here, and the dialogs in the order they showed.
     ''' </summary>
     Private ReadOnly seenForms As New List(Of Form)
     Private ReadOnly shownDialogs As New List(Of Form)
 
     Private Sub EnableAfterDialog(ByVal sender As Object, ByVal e As EventArgs)
-        For Each open As Form In Application.OpenForms
-            If Not seenForms.Contains(open) Then seenForms.Add(open) : AddHandler open.VisibleChanged, AddressOf EnableAfterDialog
+        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not seenForms.Contains(open) Then seenForms.Add(open)
             If open.Modal And open.Visible And Not shownDialogs.Contains(open) Then shownDialogs.Add(open)
         Next
         shownDialogs.RemoveAll(Function(dialog) Not dialog.Visible)
         Dim topDialog As Form = shownDialogs.LastOrDefault()
-        For Each open As Form In seenForms
+        For Each open As Form In seenForms.ToList()
             If (topDialog Is Nothing Or open Is topDialog) And Not open.Enabled And Not open.IsDisposed Then open.Enabled = True
         Next
     End Sub

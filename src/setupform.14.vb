@@ -406,7 +406,9 @@ Partial Public Class setupform
         End If
         'now erase file
 
-        If LogDaybut.Enabled = False Then
+        ' LogDaybut is disabled exactly when the takings go by invoice; under Mono the button also
+        ' reads disabled while its form is, after a dialog, so the choice itself is read.
+        If LogInvCK.Checked Then
             response = MsgBox("Would you like to Delete and Reset days Takings", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Reset")
             ' Deleting the file clears the takings, so the next report finds none.
             If response = vbYes Then Kill(NetPath + "DayTake" + computer + ".pos")

@@ -294,6 +294,12 @@ Public Class SetupTests
                    File.Delete(ledger)
                    InSetup(Sub(s)
                                Ui.Click(s.takSetBut)
+                               ' Logged by the day, the report alone on A4 keeps the takings without asking.
+                               s.logDayCk.Checked = True : Ui.Click(s.logDayCk)
+                               Ui.Answers.Enqueue(DialogResult.Yes) : Ui.Answers.Enqueue(DialogResult.No)
+                               Ui.Dialogs.Enqueue(Sub(d) CType(d, utilform).Printbut.PerformClick())
+                               Ui.Click(s.viewdaytakeBut)
+                               Assert.DoesNotContain(Ui.Messages, Function(m) m.StartsWith("Reset"))
                                ' Report: print (Yes), totals (No), Print on the choice panel; then OK to log.
                                Ui.Answers.Enqueue(DialogResult.Yes) : Ui.Answers.Enqueue(DialogResult.No)
                                Ui.Dialogs.Enqueue(Sub(d) Ui.Click(CType(d, utilform).Printbut))
