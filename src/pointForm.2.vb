@@ -32,13 +32,13 @@ Partial Public Class pointForm
     Private ReadOnly shownDialogs As New List(Of Form)
 
     Private Sub EnableAfterDialog(ByVal sender As Object, ByVal e As EventArgs)
-        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+        For Each open As Form In Application.OpenForms
             If Not seenForms.Contains(open) Then seenForms.Add(open)
             If open.Modal And open.Visible And Not shownDialogs.Contains(open) Then shownDialogs.Add(open)
         Next
         shownDialogs.RemoveAll(Function(dialog) Not dialog.Visible)
         Dim topDialog As Form = shownDialogs.LastOrDefault()
-        For Each open As Form In seenForms.ToList()
+        For Each open As Form In seenForms
             If (topDialog Is Nothing Or open Is topDialog) And Not open.Enabled And Not open.IsDisposed Then open.Enabled = True
         Next
     End Sub
