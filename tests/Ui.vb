@@ -78,12 +78,15 @@ Public Module Ui
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
-        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not open.Modal OrElse Not open.Visible OrElse handled.Contains(open) Then Continue For
+        Dim forms = Application.OpenForms.Cast(Of Form)().ToList()
+        ' A box shown from a dialog's Load is answered first: the dialog gets its action once it shows.
+        Dim boxOpen = forms.Any(Function(f) f.Visible AndAlso IsBox(f))
+        For Each open As Form In forms
+            If Not open.Modal OrElse Not open.Visible OrElse handled.Contains(open) OrElse (boxOpen AndAlso Not IsBox(open)) Then Continue For
             handled.Add(open)
             ' A form the program shows again (its default instance) is answered again.
             AddHandler open.VisibleChanged, AddressOf Forget
-            If open.GetType().Name.Contains("MessageBox") Then
+            If IsBox(open) Then
                 Messages.Add(open.Text & ": " & MessageText(open))
                 open.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
             ElseIf Dialogs.Count > 0 Then
@@ -105,6 +108,10 @@ Public Module Ui
             End If
         Next
     End Sub
+
+    Private Function IsBox(ByVal open As Form) As Boolean
+        Return open.GetType().Name.Contains("MessageBox")
+    End Function
 
     Private Sub Forget(ByVal sender As Object, ByVal e As EventArgs)
         Dim shown = CType(sender, Form)
