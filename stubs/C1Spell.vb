@@ -46,6 +46,7 @@ Namespace C1.Win.C1Spell
         Private words As WordList
         Private ReadOnly ownWords As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         Private ReadOnly typingBoxes As New Dictionary(Of Control, Color)
+        Private Const WordPattern As String = "[A-Za-z][A-Za-z0-9']*"
 
         ''' <summary>Checks a box as the user types: its text shows in UnderlineColor while it holds an unknown word.</summary>
         Public Sub CheckTyping(ByVal box As Control)
@@ -58,7 +59,7 @@ Namespace C1.Win.C1Spell
         Private Sub TypingBox_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
             Dim box As Control = CType(sender, Control)
             If words Is Nothing Then LoadWords()
-            Dim unknown As Boolean = Regex.Matches(box.Text, "[A-Za-z][A-Za-z0-9']*").Cast(Of Match)().Any(Function(m) Not IsKnown(m.Value.TrimEnd("'"c)))
+            Dim unknown As Boolean = Regex.Matches(box.Text, WordPattern).Cast(Of Match)().Any(Function(m) Not IsKnown(m.Value.TrimEnd("'"c)))
             box.ForeColor = If(unknown, UnderlineColor, typingBoxes(box))
         End Sub
 
@@ -71,7 +72,7 @@ Namespace C1.Win.C1Spell
             Dim ignored As New HashSet(Of String)(StringComparer.Ordinal)
             Dim position As Integer = 0
             Do
-                Dim found As Match = Regex.Match(text.Substring(position), "[A-Za-z][A-Za-z0-9']*")
+                Dim found As Match = Regex.Match(text.Substring(position), WordPattern)
                 If Not found.Success Then Exit Do
                 Dim start As Integer = position + found.Index
                 Dim word As String = found.Value.TrimEnd("'"c)
