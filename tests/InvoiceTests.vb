@@ -15,12 +15,6 @@ Public Class InvoiceTests
         Ui.Click(Till.Form.listInvBut)
     End Sub
 
-    ''' <summary>Clicks a button through its OnClick with no message pumped after it, as a user's click
-    ''' returns straight to the dialog's loop.</summary>
-    Private Shared Sub Press(ByVal button As Button)
-        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(button, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Answers the next modal form from its own message loop, so boxes it opens are answered too.</summary>
     Private Shared Sub Later(ByVal work As Action(Of Form))
         Ui.Dialogs.Enqueue(Sub(f) f.BeginInvoke(work, f))
@@ -220,9 +214,9 @@ Public Class InvoiceTests
                                                                         End Sub)
                                                      Ui.Click(p.catbut)
                                                      p.bankbox.Text = "2"
-                                                     Press(p.okbut)
+                                                     Raise(p.okbut, "OnClick", EventArgs.Empty, False)
                                                  End Sub)
-                              Press(l.PayBut)
+                              Raise(l.PayBut, "OnClick", EventArgs.Empty, False)
                           End Sub)
                End Sub)
         Ui.Run(Sub()

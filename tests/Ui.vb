@@ -58,10 +58,11 @@ Public Module Ui
         Raise(target, "OnMouseDown", New MouseEventArgs(button, 1, 5, 5, 0))
     End Sub
 
-    ''' <summary>Raises a control's event through its own On... method, e.g. OnColumnClick.</summary>
-    Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs)
+    ''' <summary>Raises a control's event through its own On... method, e.g. OnColumnClick. With pump
+    ''' False no message is pumped after it, as a user's click returns straight to the dialog's loop.</summary>
+    Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal args As EventArgs, Optional ByVal pump As Boolean = True)
         target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
-        Application.DoEvents()
+        If pump Then Application.DoEvents()
     End Sub
 
     Private Sub Loop_()
