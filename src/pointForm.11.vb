@@ -39,6 +39,8 @@ Partial Public Class pointForm
     ''' </summary>
     Public Sub fillboxs()
         If row = 0 Then row = 1
+        ' A priced line left with no quantity is booked as the 1 it is shown with below.
+        If Val(posBot0.posItem0(lastRec).Qty0) = 0 And Val(posBot0.posItem0(lastRec).Sell0) <> 0 Then posBot0.posItem0(lastRec).Qty0 = "1".PadLeft(6)
         ' Must run before lastRec and lastposline0 are overwritten below, because it compares the
         ' previously selected line with its snapshot.
         editRetotal(0)

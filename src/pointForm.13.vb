@@ -27,6 +27,7 @@ Partial Public Class pointForm
                         AdjustStockAndSales(0, posBot0.posItem0(I), "N", Val(PosTop0.month0), Val(PosTop0.year0), 0)
                     End If
                 Next
+                lastposline0 = posBot0.posItem0(lastRec)
                 fillboxs()
             End If
         Else
@@ -52,6 +53,7 @@ Partial Public Class pointForm
                         AdjustStockAndSales(0, posBot0.posItem0(I), "N", Val(PosTop0.month0), Val(PosTop0.year0), 0)
                     End If
                 Next
+                lastposline0 = posBot0.posItem0(lastRec)
                 fillboxs()
             End If
         Else
@@ -77,6 +79,7 @@ Partial Public Class pointForm
                         AdjustStockAndSales(0, posBot0.posItem0(I), "N", Val(PosTop0.month0), Val(PosTop0.year0), 0)
                     End If
                 Next
+                lastposline0 = posBot0.posItem0(lastRec)
                 fillboxs()
             End If
         Else
@@ -119,6 +122,7 @@ Partial Public Class pointForm
                         AdjustStockAndSales(0, posBot0.posItem0(I), "N", Val(PosTop0.month0), Val(PosTop0.year0), 0)
                     End If
                 Next
+                lastposline0 = posBot0.posItem0(lastRec)
                 fillboxs()
 
             End If

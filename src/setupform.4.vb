@@ -276,7 +276,7 @@ ErrorHandler:
         ' PS drives the drawer through the docket printer, using whichever kind of port the docket
         ' printer is set to.
         If Mid(Trim(posCompSetup0.IDrawPort0), 1, 2) = "PS" Then
-            If posCompSetup0.IDocketPort0 = "WD" Then
+            If Trim(posCompSetup0.IDocketPort0) = "WD" Then
                 Me.Cursor = Cursors.WaitCursor
 
                 PrintDocument1.PrinterSettings.PrinterName = Trim(posCompSetup0.docketName0)

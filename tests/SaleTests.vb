@@ -166,7 +166,17 @@ Public Class SaleTests
                    For Each part In {"BOLT10", "NUT10"}
                        Scan(part)
                    Next
+                   loadone("Stock.Pbf", 0, 2, 1, 416)
+                   Dim nuts = CInt(Val(partrec0.Stock0))
                    Ui.Click(f.editBut)
+                   ' An emptied quantity is 1 again when Return leaves the line, and booked as 1.
+                   Ui.Raise(f.QtyBox2, "OnEnter", EventArgs.Empty)
+                   f.QtyBox2.Text = ""
+                   Ui.Raise(f.QtyBox2, "OnLeave", EventArgs.Empty)
+                   Ui.Key(f.QtyBox2, Keys.Return)
+                   Assert.Equal(1, Val(posBot0.posItem0(1).Qty0))
+                   loadone("Stock.Pbf", 0, 2, 1, 416)
+                   Assert.Equal(nuts, CInt(Val(partrec0.Stock0)))
                    Ui.Raise(f.QtyBox1, "OnEnter", EventArgs.Empty)
                    f.QtyBox1.Text = "3"
                    Ui.Raise(f.QtyBox1, "OnLeave", EventArgs.Empty)
@@ -185,6 +195,13 @@ Public Class SaleTests
                End Sub)
     End Sub
 
+    ''' <summary>The year's sales amount of a Stock.Pbf part, from its sales file.</summary>
+    Private Shared Function Sold(ByVal record As Integer) As Decimal
+        ReDim salefileRec0.salesmonth0(12)
+        loadone("Stock" & taxyear & ".Pbs", 0, record, 24, saleLn)
+        Return Val(salefileRec0.salesmonth0(0).partsold0)
+    End Function
+
     <Fact>
     Public Sub ChangingThePriceLevelRepricesTheLines()
         Till.Start()
@@ -194,12 +211,16 @@ Public Class SaleTests
                    loadone("Stock.Pbf", 0, 3, 1, 416)
                    partrec0.Trade0 = "1.80"
                    saveone("Stock.Pbf", 0, 3, 1, 416)
+                   Dim before = Sold(3)
                    Scan("AXLE5")
                    Assert.Equal(2.2, Val(PosTop0.total0))
+                   ' The rate is changed with the cursor on the priced line, which is booked once.
+                   Ui.Click(f.listUpBut)
                    Ui.Click(f.custBut)
                    Ui.Answers.Enqueue(DialogResult.Yes)
                    f.TradeCk.Checked = True
                    Assert.Equal(1.8, Val(PosTop0.total0))
+                   Assert.Equal(before + 1.8D, Sold(3))
                    Assert.Equal({"Change Price Rate: Do you wish to reset sell amounts to the Trade rate?"}, Ui.Messages)
                    Ui.Answers.Enqueue(DialogResult.Yes)
                    f.RetailCk.Checked = True

@@ -188,6 +188,30 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub CashDrawerOnThePrinterSocketOpensOnACashSaleAfterARestart()
+        Within(Sub()
+                   SetupData.DocketOnDriver("Docket")
+                   InSetup(Sub(s)
+                               s.CashDrawCK.Checked = True : s.DrawPort.Text = "Printer Socket"
+                               Ui.Click(s.okBut)
+                           End Sub)
+                   ' A restart reads the setup back from its file, the port padded to its width.
+                   loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
+                   Dim before = SetupData.Pdfs()
+                   Till.Form.scanBox.Text = "NUT10"
+                   Ui.Key(Till.Form.scanBox, Keys.T)
+                   Ui.Key(Till.Form.scanBox, Keys.Return)
+                   Ui.Dialogs.Enqueue(Sub(pad)
+                                          CType(pad, utilform).TextBox.Text = "10.00"
+                                          Ui.Click(CType(pad, utilform).okBut)
+                                      End Sub)
+                   Ui.Dialogs.Enqueue(Sub(d) SetupData.ChoosePrinter(d, "Docket"))
+                   Ui.Click(Till.Form.PayCashBut)
+                   Assert.Equal({"Docket"}, SetupData.NewPdfs(before, 1).Select(AddressOf SetupData.Queue))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TillCashCountAndItsPrint()
         Within(Sub()
                    SetupData.DocketOnDriver("Docket")
