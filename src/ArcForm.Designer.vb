@@ -325,7 +325,7 @@ Partial Class ArcForm
         Me.FindTopLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.FindTopLabel.Location = New System.Drawing.Point(30, 19)
         Me.FindTopLabel.Name = "FindTopLabel"
-        Me.FindTopLabel.Size = New System.Drawing.Size(514, 28)
+        Me.FindTopLabel.Size = New System.Drawing.Size(514, 30)
         Me.FindTopLabel.TabIndex = 32
         Me.FindTopLabel.Text = "Find Invoices "
         Me.FindTopLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

@@ -865,10 +865,10 @@ Partial Class Payform
         Me.datelabel.BackColor = System.Drawing.Color.Lavender
         Me.datelabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.datelabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.datelabel.Location = New System.Drawing.Point(39, 2)
+        Me.datelabel.Location = New System.Drawing.Point(39, 1)
         Me.datelabel.Name = "datelabel"
         Me.datelabel.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
-        Me.datelabel.Size = New System.Drawing.Size(111, 30)
+        Me.datelabel.Size = New System.Drawing.Size(111, 32)
         Me.datelabel.TabIndex = 2
         Me.datelabel.Tag = "Click to jump to today's date (shows  month and year to which to save this Transa" & _
             "ction."

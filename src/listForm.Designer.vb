@@ -817,7 +817,7 @@ Partial Class listForm
         Me.FindTopLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.FindTopLabel.Location = New System.Drawing.Point(15, 15)
         Me.FindTopLabel.Name = "FindTopLabel"
-        Me.FindTopLabel.Size = New System.Drawing.Size(668, 28)
+        Me.FindTopLabel.Size = New System.Drawing.Size(668, 30)
         Me.FindTopLabel.TabIndex = 32
         Me.FindTopLabel.Text = "List Invoices "
         Me.FindTopLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

@@ -157,7 +157,7 @@ Partial Class pointForm
         Me.CustNameLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.CustNameLabel.Location = New System.Drawing.Point(11, 3)
         Me.CustNameLabel.Name = "CustNameLabel"
-        Me.CustNameLabel.Size = New System.Drawing.Size(425, 24)
+        Me.CustNameLabel.Size = New System.Drawing.Size(425, 25)
         Me.CustNameLabel.TabIndex = 220
         Me.CustNameLabel.Tag = "Customer Name on Invoice. F7 or click to change."
         Me.CustNameLabel.Text = "CASH SALE"
@@ -784,7 +784,7 @@ Partial Class pointForm
         Me.taxtotLabel.ForeColor = System.Drawing.Color.Green
         Me.taxtotLabel.Location = New System.Drawing.Point(409, 365)
         Me.taxtotLabel.Name = "taxtotLabel"
-        Me.taxtotLabel.Size = New System.Drawing.Size(114, 20)
+        Me.taxtotLabel.Size = New System.Drawing.Size(114, 21)
         Me.taxtotLabel.TabIndex = 50
         Me.taxtotLabel.Tag = "Tax on Invoice."
         Me.taxtotLabel.Text = "$0.00"
@@ -797,9 +797,9 @@ Partial Class pointForm
         Me.changeLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.changeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.changeLabel.ForeColor = System.Drawing.Color.RoyalBlue
-        Me.changeLabel.Location = New System.Drawing.Point(125, 360)
+        Me.changeLabel.Location = New System.Drawing.Point(125, 359)
         Me.changeLabel.Name = "changeLabel"
-        Me.changeLabel.Size = New System.Drawing.Size(189, 28)
+        Me.changeLabel.Size = New System.Drawing.Size(189, 30)
         Me.changeLabel.TabIndex = 49
         Me.changeLabel.Tag = "Change to be given."
         Me.changeLabel.Text = "$0.00"
@@ -812,9 +812,9 @@ Partial Class pointForm
         Me.GtotLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.GtotLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GtotLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.GtotLabel.Location = New System.Drawing.Point(624, 360)
+        Me.GtotLabel.Location = New System.Drawing.Point(624, 359)
         Me.GtotLabel.Name = "GtotLabel"
-        Me.GtotLabel.Size = New System.Drawing.Size(199, 28)
+        Me.GtotLabel.Size = New System.Drawing.Size(199, 30)
         Me.GtotLabel.TabIndex = 48
         Me.GtotLabel.Tag = "Amount to be Paid on this Invoice."
         Me.GtotLabel.Text = "$0.00"

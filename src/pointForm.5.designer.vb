@@ -622,7 +622,7 @@ Partial Class pointForm
         Me.nameBotPan.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.nameBotPan.Location = New System.Drawing.Point(303, 503)
         Me.nameBotPan.Name = "nameBotPan"
-        Me.nameBotPan.Size = New System.Drawing.Size(425, 24)
+        Me.nameBotPan.Size = New System.Drawing.Size(425, 25)
         Me.nameBotPan.TabIndex = 225
         Me.nameBotPan.Tag = "Customer Name on Invoice. F7 or click to change."
         Me.nameBotPan.Text = "CASH SALE"

@@ -586,7 +586,7 @@ Partial Public Class pointForm
         Me.filebox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.filebox.Location = New System.Drawing.Point(621, 25)
         Me.filebox.Name = "filebox"
-        Me.filebox.Size = New System.Drawing.Size(80, 15)
+        Me.filebox.Size = New System.Drawing.Size(80, 16)
         Me.filebox.TabIndex = 149
         Me.filebox.Text = "00000000"
         Me.filebox.TextAlign = System.Drawing.ContentAlignment.BottomCenter

@@ -523,7 +523,7 @@ Partial Class salesForm
         Me.countLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.countLabel.Location = New System.Drawing.Point(765, 12)
         Me.countLabel.Name = "countLabel"
-        Me.countLabel.Size = New System.Drawing.Size(65, 17)
+        Me.countLabel.Size = New System.Drawing.Size(65, 18)
         Me.countLabel.TabIndex = 60
         Me.countLabel.Text = "000000"
         '

@@ -89,6 +89,7 @@ Public Class ArchiveTests
                    OpenArchive()
                    Ui.Click(Arc.OkTopBut)
                    Assert.True(Arc.IvfindPanel.Visible)
+                   SaleTests.AssertDrawn(Arc.FindTopLabel)
                    Arc.findBox.Text = "Smith"
                    Ui.Click(Arc.AllActBut)
                    Ui.Click(Arc.ExitarchSetupBut)
@@ -178,6 +179,7 @@ Public Class ArchiveTests
                    Assert.True(sales.Visible, String.Join("|", Ui.Messages))
                    Assert.False(Arc.Visible)
                    Assert.Equal("84 $135.30", sales.countLabel.Text & " " & sales.totLabel.Text)
+                   SaleTests.AssertDrawn(sales.countLabel)
                    Dim before = SetupData.Pdfs()
                    Ui.Dialogs.Enqueue(Sub(u) Ui.Click(CType(u, utilform).Printbut))
                    Ui.Click(sales.printBut)

@@ -9,6 +9,13 @@ Public Class SaleTests
         Ui.Key(Till.Form.scanBox, Keys.Return)
     End Sub
 
+    ''' <summary>Mono's Label draws no line that does not fit its inside: each label must hold its font's line.</summary>
+    Friend Shared Sub AssertDrawn(ByVal ParamArray labels As Label())
+        For Each l In labels
+            Assert.True(l.ClientSize.Height - l.Padding.Vertical >= TextRenderer.MeasureText(l.Text, l.Font).Height, l.Name & " is too short to draw its text")
+        Next
+    End Sub
+
     <Fact>
     Public Sub ScanningAPartSellsItAndAdjustsStock()
         Till.Start()
@@ -45,6 +52,7 @@ Public Class SaleTests
                                       End Sub)
                    Ui.Click(f.PayCashBut)
                    Assert.Equal("$3.90", f.changeLabel.Text)
+                   AssertDrawn(f.GtotLabel, f.taxtotLabel, f.changeLabel, f.filebox, f.CustNameLabel, f.nameBotPan)
                    Assert.Equal(0, Val(PosTop0.total0))
                    Dim month = datemonth0 & "-" & Mid(dateyear0, 3, 2)
                    Assert.True(File.Exists(Path.Combine(Till.DataFolder, month & "-top1.arc")))
