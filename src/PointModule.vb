@@ -1129,7 +1129,7 @@ ProgErr:
                     Dim printSent As Double = Val(printStat0) + Val(sentEmail0)
                     key = printSent.ToString() & ArayRecNum0
                 ElseIf rwmod.SortIndex = 9 Then
-                    key = invTotal0
+                    key = Format(Val(invTotal0), "0000000.00")
                 ElseIf rwmod.SortIndex = 10 Then
                     key = job0
                 ElseIf rwmod.SortIndex = 11 Then

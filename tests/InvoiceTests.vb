@@ -99,21 +99,24 @@ Public Class InvoiceTests
     <Fact>
     Public Sub ColumnSortAndTypeAheadPickTheRow()
         Till.Start()
-        Dim sorted As List(Of String)
+        Dim sorted, byTotal As List(Of String)
         Dim picked As String = ""
         Ui.Run(Sub()
-                   MakeInvoice("S", 1, "N", 2, "Yak Sorting", 10)
-                   MakeInvoice("S", 2, "N", 2, "Xylo Sorting", 20)
+                   MakeInvoice("S", 1, "N", 2, "Yak Sorting", 4.4D)
+                   MakeInvoice("S", 2, "N", 2, "Xylo Sorting", 11)
                    InList(Sub(l)
                               FindAll(l, "SORTING")
                               Raise(l.Listall, "OnColumnClick", New ColumnClickEventArgs(3))
                               sorted = Mine(l, "S")
+                              Raise(l.Listall, "OnColumnClick", New ColumnClickEventArgs(9))
+                              byTotal = Mine(l, "S")
                               Raise(l.Listall, "OnKeyPress", New KeyPressEventArgs("s"c))
                               Raise(l.Listall, "OnKeyPress", New KeyPressEventArgs("1"c))
                               picked = l.Listall.FocusedItem.SubItems(1).Text & " " & l.Listall.Columns(1).Text
                           End Sub)
                End Sub)
-        Assert.Equal({"S2 Inv-Odue $20.00", "S1 Inv-Odue $10.00"}, sorted)
+        Assert.Equal({"S2 Inv-Odue $11.00", "S1 Inv-Odue $4.40"}, sorted)
+        Assert.Equal({"S1 Inv-Odue $4.40", "S2 Inv-Odue $11.00"}, byTotal)
         Assert.StartsWith("S1 *", picked)
     End Sub
     ''' <summary>The sale screen's payment box: Eftpos for the whole amount, then Paid.</summary>
