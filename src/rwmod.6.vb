@@ -217,10 +217,10 @@ lockederror:
 
     ''' <summary>
     ''' Adds payment and tax figures of each sale having part findtext to the module totals, which
-    ''' are not zeroed here. endi returns the number of matching lines.
+    ''' are not zeroed here. endi returns the number of matching sales.
     ''' </summary>
     Public Sub findPartArchive(ByVal NameDate As String, ByRef endi As Integer, ByVal findtext As String, ByVal Till As String, ByVal ln As Integer)
-        Dim al(), ent, j As Integer
+        Dim al(), ent, j, sale As Integer
         Dim fih As FileStream
 
         Dim rec As String
@@ -258,12 +258,12 @@ lockederror:
             fin.ReadBlock(buffer, 0, ln)
             rec = New String(buffer)
 
-            ' The part number match is trimmed and case-insensitive.
-            If UCase(Trim(Mid(rec, 20, 15))) = UCase(Trim(findtext)) Then
+            ' The part number match is trimmed and case-insensitive. A sale's lines lie together,
+            ' so a sale with more lines of the part is taken once, at its first.
+            If UCase(Trim(Mid(rec, 20, 15))) = UCase(Trim(findtext)) And Val(Mid(rec, 152, 7)) <> sale Then
                 j = j + 1
-                ' Each matching line adds its sale again, so a sale with two lines of the part
-                ' counts twice.
-                FileGet(1, toparay0(j), Val(Mid(rec, 152, 7)))
+                sale = Val(Mid(rec, 152, 7))
+                FileGet(1, toparay0(j), sale)
                 arctot = arctot + Val(toparay0(j).total0)
                 archcost = archcost + Val(toparay0(j).cost0)
                 ' Stat "P" marks a fully paid sale, which adds total less cashout as paid.

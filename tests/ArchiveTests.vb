@@ -82,6 +82,15 @@ Public Class ArchiveTests
         Arc.archall.FocusedItem = Arc.archall.Items(row)
     End Sub
 
+    ''' <summary>The archive's Find Part No., answered with the part number.</summary>
+    Private Sub FindPart(ByVal part As String)
+        Ui.Dialogs.Enqueue(Sub(f)
+                               f.Controls.OfType(Of TextBox)().Concat(f.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of TextBox)())).First().Text = part
+                               f.DialogResult = DialogResult.OK
+                           End Sub)
+        Ui.Click(Arc.PartsFindBut)
+    End Sub
+
     <Fact>
     Public Sub FindsInvoicesByTextAndByPartNumber()
         Till.Start()
@@ -95,12 +104,12 @@ Public Class ArchiveTests
                    Ui.Click(Arc.ExitarchSetupBut)
                    Assert.Equal("A00502", Invoices())
                    Ui.Click(Arc.exitbut)
-                   Ui.Dialogs.Enqueue(Sub(f)
-                                          f.Controls.OfType(Of TextBox)().Concat(f.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of TextBox)())).First().Text = "BOLT10"
-                                          f.DialogResult = DialogResult.OK
-                                      End Sub)
-                   Ui.Click(Arc.PartsFindBut)
+                   FindPart("BOLT10")
                    Assert.Equal("A00501 A00502", String.Join(" ", Invoices().Split(" "c).OrderBy(Function(x) x)))
+                   Ui.Click(Arc.exitbut)
+                   ' A00503 holds NUT10 on all its 80 lines: it is one row, counted once.
+                   FindPart("NUT10")
+                   Assert.Equal("2 $115.50 A00502 A00503", Arc.countLabel.Text & " " & Arc.totLabel.Text & " " & String.Join(" ", Invoices().Split(" "c).OrderBy(Function(x) x)))
                    Ui.Click(Arc.exitbut)
                    Ui.Dialogs.Enqueue(Sub(f)
                                           custrecnum = 2
