@@ -178,6 +178,7 @@ Partial Public Class custInputForm
         ServDaysBox.Text = Trim$(custrec0.serday0)
         LastDatebox.Text = Trim$(custrec0.lastdate0)
         LastINVbox.Text = Trim$(custrec0.lastinv0)
+        If custrec0.doc0 = "1" Then docCk.Checked = True Else docCk.Checked = False
 
         namebox.Select()
 

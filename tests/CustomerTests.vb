@@ -216,7 +216,7 @@ Public Class CustomerTests
                                   Dim d As custInputForm = CType(g, custInputForm)
                                   seen.Add(d.topLabel.Text & "/" & Record(4).locktag0)
                                   d.Contactbox.Text = "Bob" : d.memoBox.Text = "Cash only" : d.MemoCk.Checked = True
-                                  d.notesbox.Text = "Side gate."
+                                  d.notesbox.Text = "Side gate." : d.docCk.Checked = True
                                   Ui.Click(d.okbut)
                               End Sub)
                      Ui.Click(c.changebut)
@@ -239,7 +239,7 @@ Public Class CustomerTests
                                   Ui.Click(d.okbut)
                               End Sub)
                      Ui.Click(c.changebut)
-                     seen.Add(Record(5).locktag0 & "/" & Trim(Record(5).contact0) & "/" & c.custlist.Items(c.custlist.FocusedItem.Index).SubItems(2).Text.Trim())
+                     seen.Add(Record(5).locktag0 & "/" & Trim(Record(5).contact0) & "/" & c.custlist.Items(c.custlist.FocusedItem.Index).SubItems(2).Text.Trim() & "/" & Record(5).doc0)
                      Ui.Click(c.exitbut)
                  End Sub)
         Ui.Run(Sub()
@@ -247,9 +247,9 @@ Public Class CustomerTests
                    Ui.Click(Till.Form.CustListBut)
                End Sub)
         Finish()
-        Assert.Equal({"Change Customer Account 4/1", "Jones Plumbing/Bob", "Change supplier Account 5/1", "0/0396 000 111", "0/Sue/Sue"}, seen.ToArray())
+        Assert.Equal({"Change Customer Account 4/1", "Jones Plumbing/Bob", "Change supplier Account 5/1", "0/0396 000 111", "0/Sue/Sue/0"}, seen.ToArray())
         Ui.Run(Sub()
-                   Assert.Equal("0", Record(4).locktag0)
+                   Assert.Equal("01", Record(4).locktag0 & Record(4).doc0)
                    loadone("ANameMemo.bw1", 0, 4, 11, 256)
                    loadone("ANameNote.bw1", 0, 4, 12, 2000)
                    Assert.Equal("*Cash only", Trim(memo0.TextMemo0))
