@@ -144,7 +144,9 @@ Public Class viewform
 
                     temptot = 0 : tot = 0 : subtot = 0 : Gtot = 0
 
-                    PrintPreviewControl1.Document.Print()
+                    ' The back page (doctype 6) prints through the list form's document, as Print Back of
+                    ' Page does; under Mono the preview's own document prints only to the preview.
+                    listForm.PrintDocument1.Print()
 
                 End If
 
@@ -224,7 +226,7 @@ Public Class viewform
         payoptPrn = 0
         If MsgBox("Do you wish to Print Payment Details as well as Conditions of Sales.", _
                   vbQuestion + vbYesNo, "Print Conditions") = MsgBoxResult.Yes Then payoptPrn = 1
-        viewtype = 6
+        doctype = 6 : viewtype = 6
         ' Runs the show logic again with viewtype 6, which also hides this button. The handler
         ' ignores its arguments.
         viewform_VisibleChanged(Nothing, Nothing)

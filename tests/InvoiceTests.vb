@@ -286,6 +286,9 @@ Public Class InvoiceTests
                                         Ui.Answers.Enqueue(DialogResult.No)
                                         Ui.Click(v.stylebut)
                                         back = viewtype & " " & v.stylebut.Visible & " " & payoptPrn
+                                        before = SetupData.Pdfs()
+                                        Ui.Click(v.printreportbut)
+                                        printed.AddRange(NewPdfText(before, 1))
                                         v.NumericUpDown1.Value = 100
                                         Ui.Click(v.nextBut)
                                     End Sub)
@@ -293,7 +296,9 @@ Public Class InvoiceTests
                           End Sub)
                End Sub)
         Assert.Equal("0.5 2", zoom)
-        Assert.Contains(printed, Function(t) t.Contains("View Print"))
+        Assert.Contains("View Print", printed(0))
+        ' PRINT with the back page shown prints the conditions of sale, not the invoice.
+        Assert.Contains("Goods remain ours until paid.", printed(1))
         Assert.Equal("6 False 0", back)
         Assert.Equal(1, nextinvshow)
         nextinvshow = 0
