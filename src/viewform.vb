@@ -93,6 +93,9 @@ Public Class viewform
 
             temptot = 0 : tot = 0 : subtot = 0 : Gtot = 0
 
+            ' As in setup's printtype: a docket print leaves PrintDocument1 on the docket printer;
+            ' A4 goes to the default printer.
+            setupform.PrintDocument1.PrinterSettings.PrinterName = New Drawing.Printing.PrinterSettings().PrinterName
             If Val(posCompSetup0.IDockPrint0) = 1 Then
                 If MsgBox("Print to the Docket Printer", vbYesNo + vbQuestion, "Select Printer") = MsgBoxResult.Yes Then
                     doctype = 15

@@ -253,13 +253,15 @@ Public Class SetupTests
     <Fact>
     Public Sub DayTakingsReportViewAndPrint()
         Within(Sub()
+                   SetupData.DocketOnDriver("Docket")
                    SetupData.Sale("101", "110.00", "60.00", "50.00", "0")
                    Dim before = SetupData.Pdfs()
                    InSetup(Sub(s)
-                               ' Yes = print, Yes = all, then Print on the choice panel: A4.
-                               Ui.Answers.Enqueue(DialogResult.Yes) : Ui.Answers.Enqueue(DialogResult.Yes)
-                               Ui.Dialogs.Enqueue(Sub(d) Ui.Click(CType(d, utilform).Printbut))
+                               ' Yes = print, Yes = all, Yes = the docket printer (chosen, as its paper is wide).
+                               Ui.Answers.Enqueue(DialogResult.Yes) : Ui.Answers.Enqueue(DialogResult.Yes) : Ui.Answers.Enqueue(DialogResult.Yes)
+                               Ui.Dialogs.Enqueue(Sub(d) SetupData.ChoosePrinter(d, "Docket"))
                                Ui.Click(s.viewdaytakeBut)
+                               Ui.Dialogs.Clear()
                                Assert.Equal(2, DayTaketop)
                                Assert.Equal(110, Val(DayTakeAy0(0).total0))
                                Assert.Equal(50, Val(DayTakeAy0(1).card10))
@@ -277,6 +279,9 @@ Public Class SetupTests
                                                          ticks += 1
                                                          If ticks < 100 AndAlso (pages = 0 OrElse Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name.Contains("MessageBox"))) Then Return
                                                          wait.Stop()
+                                                         ' PRINT in the preview: Yes = all, No = not the docket printer, so A4.
+                                                         Ui.Answers.Enqueue(DialogResult.Yes) : Ui.Answers.Enqueue(DialogResult.No)
+                                                         Ui.Click(Point.My.MyProject.Forms.viewform.printreportbut)
                                                          Ui.Click(Point.My.MyProject.Forms.viewform.texitbut)
                                                      End Sub
                                Ui.Dialogs.Enqueue(Sub(d) wait.Start())
@@ -287,7 +292,8 @@ Public Class SetupTests
                                Assert.False(Point.My.MyProject.Forms.viewform.Visible)
                                Ui.Click(s.okBut)
                            End Sub)
-                   Assert.Single(SetupData.NewPdfs(before, 1))
+                   Dim printed = SetupData.NewPdfs(before, 2).OrderBy(Function(f) File.GetLastWriteTime(f))
+                   Assert.Equal({"Docket", "A4"}, printed.Select(AddressOf SetupData.Queue))
                    Assert.True(File.Exists("DayTake1.pos"))
                End Sub)
     End Sub
