@@ -71,8 +71,14 @@ Public Module SetupData
     ''' <summary>The CUPS queue that printed a PDF of the stand-in, from its job number.</summary>
     Public Function Queue(ByVal pdf As String) As String
         Dim job = Text.RegularExpressions.Regex.Match(pdf, "job_(\d+)\.pdf$").Groups(1).Value
-        Dim run As Process = Process.Start(New ProcessStartInfo("lpstat", "-W completed -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim line = run.StandardOutput.ReadToEnd().Split(ChrW(10)).First(Function(l) l.Split(" "c)(0).EndsWith("-" & job))
+        ' cups-pdf may write the PDF a moment before CUPS lists its job as completed.
+        Dim line As String = Nothing
+        For i = 1 To 50
+            Dim run As Process = Process.Start(New ProcessStartInfo("lpstat", "-W completed -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            line = run.StandardOutput.ReadToEnd().Split(ChrW(10)).FirstOrDefault(Function(l) l.Split(" "c)(0).EndsWith("-" & job))
+            If line IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
         Return line.Substring(0, line.IndexOf("-"c))
     End Function
 
