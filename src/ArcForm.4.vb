@@ -112,7 +112,7 @@ Partial Public Class ArcForm
         line = line + 5
 
         PFontSize = 8
-        lcount = 0
+        If J = 1 Then lcount = 0
         If CNT = 6 Then
             While J <= postopendi
                 If archall.Items(J - 1).Selected = True Then
