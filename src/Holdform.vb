@@ -41,6 +41,9 @@ Public Class Holdform
         savedate = Date.Now
         ' "*" is not allowed in Windows file names.
         Rub = Replace(PosTop0.Name0, "*", " ")
+        For Each badChar As Char In System.IO.Path.GetInvalidFileNameChars()
+            Rub = Replace(Rub, badChar, " ")
+        Next
 
         ' Pads, cuts to 30 characters, then trims, so long names are shortened and short ones keep
         ' no padding.
@@ -102,9 +105,8 @@ Public Class Holdform
 
 err1:
         MsgBox("An error loading the Held Invoice! " + Str(Err.Number) + " - " + Err.Description, vbCritical, "ERROR")
-        ' After the message, execution carries on at the next statement, so the later copy, delete
-        ' and reload steps still run.
-        Resume Next
+        ' After the message, loading stops, so the later copy, delete and reload steps do not run.
+        Exit Sub
 
     End Sub
 
