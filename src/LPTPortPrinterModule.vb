@@ -36,13 +36,14 @@ Module LPTPortPrinterModule
             ' Lets the label paint before the port open, which may block.
             System.Windows.Forms.Application.DoEvents()
 
-            ' On any failure the user may retry. Resume re-runs the statement that failed, and
+            ' On any failure the user may retry. Retry goes back to opening the port, and
             ' Cancel leaves the port not open.
             On Error GoTo L0
             ' Reopening first closes the current writer, so only one handle is held.
             If PortIsOpen Then Me.Close()
             ' GENERIC_WRITE with no sharing and CREATE_ALWAYS. The port is held exclusively until
             ' Close.
+L1:
             MyFileHandle = CreateFile(LPTPort, &H40000000, 0, 0, 2, 0, IntPtr.Zero)
             Dim MyFileStream As New FileStream(MyFileHandle, FileAccess.Write)
             MyStreamWriter = New StreamWriter(MyFileStream)
@@ -50,7 +51,7 @@ Module LPTPortPrinterModule
             Exit Sub
 L0:
             If MsgBox(" No Docket Printer was found or is not turned on or set up " & Chr(13) &
-                  "Press RETRY if it can be fixed. ", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.RetryCancel, "Print Error") = MsgBoxResult.Retry Then Resume
+                  "Press RETRY if it can be fixed. ", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.RetryCancel, "Print Error") = MsgBoxResult.Retry Then Resume L1
 
         End Sub
 
