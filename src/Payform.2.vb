@@ -153,13 +153,13 @@ Partial Public Class Payform
         For I = 1 To 20
             ' Any nonzero reconlock0 marks the bank as locked, shown in salmon with a suffix.
             If Not Val(bank0(I).reconlock0) = 0 Then
-                ch = banklist.Items.Add(Strings.Right("0" & Str(I), 2) _
+                ch = banklist.Items.Add(Strings.Right("0" & LTrim(Str(I)), 2) _
                                        & " - " & Trim(bank0(I).bankname0) _
                                        & " (locked) ")
                 ch.BackColor = Color.LightSalmon
                 ch = Nothing
             Else
-                ch = banklist.Items.Add(Strings.Right("0" & Str(I), 2) _
+                ch = banklist.Items.Add(Strings.Right("0" & LTrim(Str(I)), 2) _
                     & " - " & Trim(bank0(I).bankname0))
                 ch.BackColor = Color.LightYellow
                 ch = Nothing
