@@ -38,6 +38,11 @@ Partial Public Class Payform
         ' Index 0 holds the combined total of the selected invoices, so tot is the shortfall left
         ' unpaid; e.g. 300.00 due with 250.00 tendered leaves 50.00.
         tot = Val(ivpayaray0(0).invTotal0) - Val(amtbox.Text)
+        If tot < 0 Then
+            MsgBox(" The Amount is more than the total of the selected Invoices. ")
+            amtbox.Focus()
+            Exit Sub
+        End If
         loadInvoice(Pre, InvNumber)
         If tot <> 0 Then
             loadInvoice(Pre, InvNumber)

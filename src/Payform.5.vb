@@ -62,6 +62,11 @@ Partial Public Class Payform
         changeamount = " "
 
         tot = Val(ivpayaray0(0).invTotal0) - Val(amtbox.Text)
+        If tot < 0 Then
+            MsgBox(" The Amount is more than the total of the selected Invoices. ")
+            amtbox.Focus()
+            Exit Sub
+        End If
 
         loadInvoice(Pre, InvNumber)
         If tot <> 0 Then
