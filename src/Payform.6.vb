@@ -31,8 +31,8 @@ Partial Public Class Payform
     End Sub
 
     Private Sub cqhbox_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles cqhbox.MouseEnter
-        ' chknum changes only here on hover, and only while catnum is below 101. The N and S keys
-        ' use whatever value it last held.
+        ' chknum is refreshed here on hover and by the N and S keys, only while catnum is below
+        ' 101. Otherwise they use whatever value it last held.
         If catnum < 101 Then chknum = Str(Val(bank0(Val(bankbox.Text)).banklastchq0))
         helpbox.Text = "" & vbCr & "Blank - Cash" & vbCr & "S - Same = " & Val(chknum) & vbCr _
             & "N - Next = " & Str(Val(chknum) + 1) & vbCr & "[+] = Plus 1 " & vbCr & "[-] = Less 1 " & vbCr & "C - Creit Card" _
@@ -78,6 +78,7 @@ Partial Public Class Payform
         If e.KeyData = Keys.Up Then Me.SelectNextControl(sender, False, True, True, True) : e.SuppressKeyPress = True
         ' N fills in chknum plus one only while catnum is below 101. Otherwise it clears the box
         ' and beeps.
+        If (e.KeyCode = Keys.N Or e.KeyCode = Keys.Decimal Or e.KeyCode = Keys.S Or e.KeyCode = Keys.F4) And catnum < 101 Then chknum = Str(Val(bank0(Val(bankbox.Text)).banklastchq0))
         If e.KeyCode = Keys.N Or e.KeyCode = Keys.Decimal Then e.SuppressKeyPress = True : If catnum < 101 Then cqhbox.Text = Trim(Str(Val(chknum) + 1)) Else cqhbox.Text = "" : Beep()
         If e.KeyCode = Keys.S Or e.KeyCode = Keys.F4 Then e.SuppressKeyPress = True : cqhbox.Text = chknum
         ' Stepping down stops at zero with a beep. Stepping up has no limit.
