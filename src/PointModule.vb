@@ -531,6 +531,11 @@ Module PointModule
 
     End Function
 
+    Private Sub ReplaceBitmap(ByRef target As System.Drawing.Bitmap, ByVal newImage As System.Drawing.Bitmap)
+        If target IsNot Nothing Then target.Dispose()
+        target = newImage
+    End Sub
+
     ''' <summary>
     ''' Reads header records 1 to 18 into HEAD0. HEAD0 holds 0 to 18, and index 0 only supplies the
     ''' record length through Len. Records 13 to 16 name the payment images and record 17 names the
@@ -550,35 +555,35 @@ Module PointModule
         On Error Resume Next
         ' NetPath is joined with no separator, so it must already end in one or be empty.
         If System.IO.File.Exists(NetPath & Trim(HEAD0(17).textdata0)) Then
-            LogoImage = New System.Drawing.Bitmap(NetPath & Trim(HEAD0(17).textdata0))
+            ReplaceBitmap(LogoImage, New System.Drawing.Bitmap(NetPath & Trim(HEAD0(17).textdata0)))
         Else : HEAD0(17).textdata0 = ""
-            LogoImage = New System.Drawing.Bitmap(My.Resources.white)
+            ReplaceBitmap(LogoImage, New System.Drawing.Bitmap(My.Resources.white))
         End If
         '======================================================================
 
 
         If System.IO.File.Exists(NetPath & Trim(HEAD0(13).textdata0)) Then
-            payImage1 = New System.Drawing.Bitmap(NetPath & Trim(HEAD0(13).textdata0))
+            ReplaceBitmap(payImage1, New System.Drawing.Bitmap(NetPath & Trim(HEAD0(13).textdata0)))
         Else : HEAD0(13).textdata0 = ""
-            payImage1 = New System.Drawing.Bitmap(My.Resources.white)
+            ReplaceBitmap(payImage1, New System.Drawing.Bitmap(My.Resources.white))
         End If
         '======================================================================
         If System.IO.File.Exists(NetPath & Trim(HEAD0(14).textdata0)) Then
-            payImage2 = New System.Drawing.Bitmap(NetPath & Trim(HEAD0(14).textdata0))
+            ReplaceBitmap(payImage2, New System.Drawing.Bitmap(NetPath & Trim(HEAD0(14).textdata0)))
         Else : HEAD0(14).textdata0 = ""
-            payImage2 = New System.Drawing.Bitmap(My.Resources.white)
+            ReplaceBitmap(payImage2, New System.Drawing.Bitmap(My.Resources.white))
         End If
         '======================================================================
         If System.IO.File.Exists(NetPath & Trim(HEAD0(15).textdata0)) Then
-            payImage3 = New System.Drawing.Bitmap(NetPath & Trim(HEAD0(15).textdata0))
+            ReplaceBitmap(payImage3, New System.Drawing.Bitmap(NetPath & Trim(HEAD0(15).textdata0)))
         Else : HEAD0(15).textdata0 = ""
-            payImage3 = New System.Drawing.Bitmap(My.Resources.white)
+            ReplaceBitmap(payImage3, New System.Drawing.Bitmap(My.Resources.white))
         End If
         '======================================================================
         If System.IO.File.Exists(NetPath & Trim(HEAD0(16).textdata0)) Then
-            payImage4 = New System.Drawing.Bitmap(NetPath & Trim(HEAD0(16).textdata0))
+            ReplaceBitmap(payImage4, New System.Drawing.Bitmap(NetPath & Trim(HEAD0(16).textdata0)))
         Else : HEAD0(16).textdata0 = ""
-            payImage4 = New System.Drawing.Bitmap(My.Resources.white)
+            ReplaceBitmap(payImage4, New System.Drawing.Bitmap(My.Resources.white))
         End If
 
     End Sub
@@ -795,6 +800,7 @@ Module PointModule
         area.Height = area.Height - 1
         area.Width = area.Width - 1
         e.Graphics.DrawRectangle(myPen, area)
+        myPen.Dispose()
     End Sub
 
     ''' <summary>
@@ -838,7 +844,8 @@ Module PointModule
 
 ' Both the normal path and any error reach here, so the port is closed either way.
 Errors:
-        sp.Close()
+        If Err.Number <> 0 Then MsgBox("Phone Dialing Failed" & vbCr & Err.Description, MsgBoxStyle.Critical, Nothing)
+        If sp IsNot Nothing Then sp.Close()
 
     End Sub
 
@@ -986,9 +993,9 @@ ProgErr:
 
         Public Overrides Function ToString() As String
             Dim key As String = Nothing
-            ' Only indexes 1 to 16 take the branches below. Anything else sorts by day and record
+            ' Only indexes 1 to 17 take the branches below. Anything else sorts by day and record
             ' number.
-            If rwmod.SortIndex > 0 And rwmod.SortIndex < 17 Then
+            If rwmod.SortIndex > 0 And rwmod.SortIndex < 18 Then
                 If rwmod.SortIndex = 1 Then
                     key = invoiceNo0
                 ElseIf rwmod.SortIndex = 2 Then
