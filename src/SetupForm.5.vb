@@ -40,6 +40,7 @@ Partial Public Class setupform
             For y = 1 To copys
                 ' The port is opened and closed for each copy, so it is never left open between
                 ' copies.
+                If SerialPort1.IsOpen Then SerialPort1.Close()
                 SerialPort1.Open()
                 If doctype = 2 Then
                     escInvoicePrint(SerialPort1)
@@ -80,6 +81,7 @@ Partial Public Class setupform
                     If doctype = 15 Then PrintDocument1.Print()
                     If doctype = 16 Then PrintDocument1.Print()
                 Next y
+                Cursor = Cursors.Default
 
             Else
                 If Mid(posCompSetup0.IDocketPort0, 1, 3) = "LPT" Or posCompSetup0.IDocketBaud0 = "V-PORT" Then
@@ -102,6 +104,7 @@ Partial Public Class setupform
         ' Keeps the normal path out of the error handler.
         Exit Sub
 printSetup_Error:
+        Cursor = Cursors.Default
         MsgBox("Printer setups are not right" & posCompSetup0.docketName0, MsgBoxStyle.Critical, "Error Printing")
 
     End Sub
@@ -138,6 +141,7 @@ Startagain:
                 temptot = 0 : tot = 0 : subtot = 0 : Gtot = 0
                 PrintDocument1.Print()
             Next y
+            Cursor = Cursors.Default
         End If
         If K = 2 Then
             Cursor = Cursors.WaitCursor
@@ -157,6 +161,7 @@ Startagain:
             aliney = Val(posCompSetup0.TOPaline0) * 3.935
             viewtype = doctype
             viewform.ShowDialog()
+            Cursor = Cursors.Default
             BringToFront()
         End If
 
