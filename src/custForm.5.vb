@@ -146,7 +146,7 @@ Partial Public Class custForm
         If CUSTfindList = 3 Then custtempendi = 0 : toplabel.Text = "FIND MODE" : exitbut.Text = "E&xit Find" : exitbut.BackColor = Color.Coral
         If CUSTfindList = 3 Then
             For I = 2 - subfind To custend
-                If InStr(FindLett, UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then custtempendi = custtempendi + 1 : custtemparay0(custtempendi) = findaray0(I)
+                If Trim(findaray0(I).name0) <> "" AndAlso InStr(FindLett, UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then custtempendi = custtempendi + 1 : custtemparay0(custtempendi) = findaray0(I)
             Next
         End If
 
