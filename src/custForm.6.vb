@@ -9,6 +9,8 @@ Partial Public Class custForm
         plocation = Eboxtext.SelectionStart
         If Eboxtext.SelectedText.Length > 0 Then
             Eboxtext.Text = Eboxtext.Text.Remove(Eboxtext.SelectionStart, Eboxtext.SelectedText.Length)
+            Eboxtext.Select()
+            Eboxtext.SelectionStart = plocation
         Else
             pwstr = ""
             upwstr = ""
@@ -110,7 +112,7 @@ Bop:
             csort = 1
             custlist.Columns(csort).Text = "*" + custlist.Columns(csort).Text
             If custlist.Items.Count < 1 Then Beep() : Exit Sub
-            custlistindex = custlist.FocusedItem.Index
+            If custlist.FocusedItem Is Nothing Then custlistindex = 0 Else custlistindex = custlist.FocusedItem.Index
             custlistnum = custlistindex + 1
             custrecnum = CInt(Val(custtemparay0(custlistnum).custnum0))
             ' A record number of 0 falls back to record 1.
@@ -145,8 +147,11 @@ Bop:
             Else
                 Beep()
                 keysfind = ""
-                hiddenTextBox.Text = pkey
                 repeat = 1
+                If hiddenTextBox.Text <> pkey Then
+                    hiddenTextBox.Text = pkey
+                    Exit Sub
+                End If
                 GoTo Bop
             End If
         End If
@@ -183,7 +188,7 @@ Bop:
         If custlist.Items.Count = 0 Then Beep() : Exit Sub
         custlist.MultiSelect = False
         custlist.Select()
-        custlistindex = custlist.FocusedItem.Index
+        If custlist.FocusedItem Is Nothing Then custlistindex = 0 Else custlistindex = custlist.FocusedItem.Index
         ' At the top the item stays selected and the beep signals the limit.
         If custlistindex > 0 Then
             custlistindex = custlistindex - 1
@@ -206,7 +211,7 @@ Bop:
         If custlist.Items.Count = 0 Then Beep() : Exit Sub
         custlist.MultiSelect = False
         custlist.Select()
-        custlistindex = custlist.FocusedItem.Index
+        If custlist.FocusedItem Is Nothing Then custlistindex = 0 Else custlistindex = custlist.FocusedItem.Index
         If custlistindex < custlist.Items.Count - 1 Then
             custlistindex = custlistindex + 1
         Else

@@ -469,6 +469,8 @@ Partial Public Class pointForm
         c = Eboxtext.SelectionStart
         If Eboxtext.SelectedText.Length > 0 Then
             Eboxtext.Text = Eboxtext.Text.Remove(Eboxtext.SelectionStart, Eboxtext.SelectedText.Length)
+            Eboxtext.Select()
+            Eboxtext.SelectionStart = c
         Else
             b = ""
             a = ""
