@@ -169,12 +169,12 @@ Partial Public Class custInputForm
         If Trim(Pcodebox1.Text) = "" Then
             Dim I As Integer
             For I = 1 To custendi
-                ' Unlike the Enter lookup, this loop does not skip custrecnum.
-                If UCase(Trim(custaray0(I).city0)) = UCase(Trim(citybox1.Text)) Then
+                ' Like the Enter lookup, this loop skips custrecnum.
+                If UCase(Trim(custaray0(I).city0)) = UCase(Trim(citybox1.Text)) And I <> custrecnum Then
                     Pcodebox1.Text = custaray0(I).post0
                     Exit Sub
                 End If
-                If UCase(Trim(custaray0(I).Dcity0)) = UCase(Trim(citybox1.Text)) Then
+                If UCase(Trim(custaray0(I).Dcity0)) = UCase(Trim(citybox1.Text)) And I <> custrecnum Then
                     Pcodebox1.Text = custaray0(I).Dpost0
                     Exit Sub
                 End If
@@ -207,11 +207,11 @@ Partial Public Class custInputForm
         If Trim(PcodeBox2.Text) = "" Then
             Dim I As Integer
             For I = 1 To custendi
-                If UCase(Trim(custaray0(I).city0)) = UCase(Trim(cityBox2.Text)) Then
+                If UCase(Trim(custaray0(I).city0)) = UCase(Trim(cityBox2.Text)) And I <> custrecnum Then
                     PcodeBox2.Text = custaray0(I).post0
                     Exit Sub
                 End If
-                If UCase(Trim(custaray0(I).Dcity0)) = UCase(Trim(cityBox2.Text)) Then
+                If UCase(Trim(custaray0(I).Dcity0)) = UCase(Trim(cityBox2.Text)) And I <> custrecnum Then
                     PcodeBox2.Text = custaray0(I).Dpost0
                     Exit Sub
                 End If
