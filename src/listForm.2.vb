@@ -6,10 +6,10 @@ Partial Public Class listForm
 
         ' A prefix that is blank or starts with a null character counts as unset. It falls back to
         ' the POS prefix, then to "A".
-        If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then
+        If Trim(ivCompSetup0.ivprelist0) = "" OrElse Asc(ivCompSetup0.ivprelist0) = 0 Then
             ivCompSetup0.ivprelist0 = posCompSetup0.ivprefix0
         End If
-        If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then
+        If Trim(ivCompSetup0.ivprelist0) = "" OrElse Asc(ivCompSetup0.ivprelist0) = 0 Then
             ivCompSetup0.ivprelist0 = "A"
         End If
         bookBox.Text = ivCompSetup0.ivprelist0
