@@ -11,10 +11,12 @@ L0:
             Listall.Columns.Item(sort).Text = Mid(Listall.Columns.Item(sort).Text, 2, Len(Listall.Columns.Item(sort).Text) - 1)
             sort = 1
             Listall.Columns.Item(sort).Text = "*" + Listall.Columns.Item(sort).Text
-            listallindex = Listall.FocusedItem.Index
-            listallnum = listallindex + 1
-            InvNumber = Val(IvAray0(listallnum).recordnum0)
-            Pre = IvAray0(listallnum).IPre0
+            If Listall.FocusedItem IsNot Nothing Then
+                listallindex = Listall.FocusedItem.Index
+                listallnum = listallindex + 1
+                InvNumber = Val(IvAray0(listallnum).recordnum0)
+                Pre = IvAray0(listallnum).IPre0
+            End If
             resetlistall()
             Listall.Focus()
         End If
