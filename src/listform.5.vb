@@ -257,7 +257,10 @@ Partial Public Class listForm
 
         Exit Sub
 eRRHAND:
-        MsgBox("An error Printing was made")
+        Printing.PFontBold = False
+        Printing.PFontSize = 10
+        Printing.PForeColor = Color.Black
+        MsgBox("An error Printing was made: " & Err.Description)
     End Sub
 
     ''' <summary>
