@@ -371,8 +371,8 @@ Partial Public Class listForm
     Private Sub EnteredBkCk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnteredBkCk.Click
         ' A first character of code 0 is treated as empty as well. The fallback order is the saved
         ' book list, then the current invoice prefix, then "A".
-        If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then ivCompSetup0.ivprelist0 = posCompSetup0.ivprefix0
-        If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then ivCompSetup0.ivprelist0 = "A"
+        If Trim(ivCompSetup0.ivprelist0) = "" OrElse Asc(ivCompSetup0.ivprelist0) = 0 Then ivCompSetup0.ivprelist0 = posCompSetup0.ivprefix0
+        If Trim(ivCompSetup0.ivprelist0) = "" OrElse Asc(ivCompSetup0.ivprelist0) = 0 Then ivCompSetup0.ivprelist0 = "A"
         bookBox.Text = ivCompSetup0.ivprelist0
 
         BookAllCk.Checked = False
