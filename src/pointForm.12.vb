@@ -64,7 +64,7 @@ Partial Public Class pointForm
         If Val(Trim(pinSetup0.pinChange0)) <> 0 And posCompSetup0.editPinLock0 = "1" And posmode <> 4 Then
             PasswordForm.Label2.Text = "Velravan Cynefen Change Pin" : password = 12
             PasswordForm.ShowDialog()
-            If password = 0 Then Call popupBut() : Activate() : scanBox.Select() : Exit Sub
+            If password = 0 Then sender.text = Trim(posBot0.posItem0(Val(sender.tag) + rowstart - 1).Sell0) : Call popupBut() : Activate() : scanBox.Select() : Exit Sub
             Activate()
         End If
         Eboxtext = sender : keyenter = 3 : keyPanel.Visible = True : HotKeyPanel.Visible = False
