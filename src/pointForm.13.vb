@@ -226,6 +226,7 @@ Partial Public Class pointForm
         ' While staff are locked, asking for staff is switched off and cannot be turned back on.
         If LockStaffCk.Checked Then
             staffCk.Checked = False
+            posCompSetup0.StaffAsk0 = "0"
             staffCk.Enabled = False
         Else
             staffCk.Enabled = True
