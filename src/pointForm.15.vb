@@ -38,6 +38,7 @@ nextline:
         J = 0
 
 loopprice: ' for must have stock
+        ateA = 0
 
         ' When the amount is asked for instead (AskCostAt0 = 1), quantity is not asked here. It is
         ' worked out from the entered amount further down.
@@ -162,7 +163,7 @@ enterSellPrice:
             End If
             ' For example, offered 12.00 and entered 10.00 gives "* Discounted" 2.00 "off" 12.00
             ' in currency format.
-            If sell < subtot Then ateA = 1 : atmesage = "* Discounted " & Format(subtot - sell, "c") & " off " & Format(subtot, "c")
+            If sell < subtot And Val(partrec0.AskCostAt0) <> 1 Then ateA = 1 : atmesage = "* Discounted " & Format(subtot - sell, "c") & " off " & Format(subtot, "c")
         End If
 
         If Val(partrec0.AskCostAt0) = 1 Then
@@ -256,7 +257,7 @@ nextrec:
         If Trim(posBot0.posItem0(J).recordNum0) = Rub And UCase(Trim(posBot0.posItem0(J).FileName0)) = UCase(FILENAME) And Val(posBot0.posItem0(J).cost0) = Val(partrec0.cost0) And Val(posBot0.posItem0(J).Sell0) = CDbl(sell) And Val(posBot0.posItem0(J).Qty0) > 0 And qty > 0 Then
             ' A merged line gets no discount note, and note = 1 stops the part remark being added
             ' again.
-            ateA = 0 : note = 1
+            If Not DCollateCk.Checked Then ateA = 0 : note = 1
             If posCompSetup0.Isoundoff0 <> "1" Then
                 On Error Resume Next
                 Dim player As New System.Media.SoundPlayer("posrep.wav")
