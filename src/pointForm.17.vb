@@ -249,8 +249,9 @@ Partial Public Class pointForm
                 hotkey0(CNT).finddata0 = Trim(filebox.Text)
             End If
 
-            ' InputBox returns an empty string on Cancel, so cancelling clears the caption.
-            hotkey0(CNT).caption0 = InputBox("Enter the Caption for this menu button", "HotKey Menu Button Change ", Trim(hotkey0(CNT).caption0))
+            ' InputBox returns an empty string on Cancel, so an empty reply keeps the caption.
+            Dim newCaption As String = InputBox("Enter the Caption for this menu button", "HotKey Menu Button Change ", Trim(hotkey0(CNT).caption0))
+            If newCaption <> "" Then hotkey0(CNT).caption0 = newCaption
             saveone("hotkeys.fil", 0, CNT, 25, hotln)
             sender.text = Trim(hotkey0(CNT).caption0)
         Else
