@@ -133,12 +133,12 @@ Partial Public Class pointForm
         posBot0.posItem0(botrecnum).Qty0 = " ".PadRight(6)
         If PosTop0.Stat0 = "P" Then
             posBot0.posItem0(botrecnum).partnum0 = "*FULLY PAID*".PadRight(15)
-            ' Only the payment text is padded to 45, so the field length varies with the amount
-            ' and date. The amount uses the current culture's currency format.
-            posBot0.posItem0(botrecnum).partname0 = Format(tendedtot, "c") & " on " & dateday0 & "-" & datemonth0 & "-" & dateyear0 & " by " & Trim(PosTop0.chequeNo0).PadRight(45)
+            ' The whole note is cut or padded to 45 characters. The amount uses the current
+            ' culture's currency format.
+            posBot0.posItem0(botrecnum).partname0 = Mid(Format(tendedtot, "c") & " on " & dateday0 & "-" & datemonth0 & "-" & dateyear0 & " by " & Trim(PosTop0.chequeNo0), 1, 45).PadRight(45)
         Else
             posBot0.posItem0(botrecnum).partnum0 = "*PART PAID*".PadRight(15)
-            posBot0.posItem0(botrecnum).partname0 = Format(tendedtot, "c") & " on " & dateday0 & "-" & datemonth0 & "-" & dateyear0 & " by " & Trim(PosTop0.chequeNo0).PadRight(45)
+            posBot0.posItem0(botrecnum).partname0 = Mid(Format(tendedtot, "c") & " on " & dateday0 & "-" & datemonth0 & "-" & dateyear0 & " by " & Trim(PosTop0.chequeNo0), 1, 45).PadRight(45)
         End If
         posBot0.posItem0(botrecnum).Points0 = "0"
         posBot0.posItem0(botrecnum).cost0 = "0".PadRight(10)
@@ -333,8 +333,10 @@ Partial Public Class pointForm
         sell = Format(sell, "0.00").ToString
         tax = GettaxonsubF(sell, ivTotAmt - ivcashout, ivTotTax)
         ' tax becomes (sell - t) / t, where t is the value GettaxonsubF returned for this
-        ' adjustment, so it is stored as a ratio rather than an amount.
-        tax = ((sell - tax) / tax)
+        ' adjustment, so it is stored as a ratio rather than an amount. When t is 0, tax stays 0.
+        If tax <> 0 Then
+            tax = ((sell - tax) / tax)
+        End If
         cleanposbot(posBot0.posItem0(botrecnum)) 'clean up the active buffer just incase
         posBot0.posItem0(botrecnum).recordNum0 = " ".PadRight(5)
         posBot0.posItem0(botrecnum).linkQty0 = Space(6)
