@@ -35,7 +35,7 @@ Partial Module rwmod
 
 err_:
         ' Errors 70 and 75 are treated as a file held by another till. Resume retries the failed
-        ' statement after a one-second wait, and the user is asked only on the sixth attempt.
+        ' statement after a one-second wait, and the user is asked on every sixth attempt.
         If Err.Number = 70 Or Err.Number = 75 Then
             System.Threading.Thread.Sleep(1000)
             ckcount = ckcount + 1
@@ -43,6 +43,7 @@ err_:
             If ckcount = 6 Then
 
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.RetryCancel + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    ckcount = 0
                     Resume
                 End If
             Else
@@ -91,8 +92,8 @@ err_:
         partsold = Val(invLinedata0.Sell0)
 
         Dim partPrft As Decimal = GetTaxF(Val(invLinedata0.cost0), partsold, Val(invLinedata0.tax0), Val(invLinedata0.TaxBeforMarkup0))
-        ' This multiplies by Qty0, not by partsoldQty. The result is rounded to between 2 and 4
-        ' decimals.
+        ' Sell0 and cost0 are per line quantity, so money multiplies by Qty0, not by partsoldQty.
+        ' The result is rounded to between 2 and 4 decimals.
         partsoldEx = Val(Format((partsold - partPrft) * CDec(Val(invLinedata0.Qty0)), "0.00##"))
 
 
@@ -118,19 +119,19 @@ err_:
         If AddTo = 0 Then
             salefileRec0.salesmonth0(0).partsoldQut0 = Val(salefileRec0.salesmonth0(0).partsoldQut0) + partsoldQty
             salefileRec0.salesmonth0(monthin).partsoldQut0 = Val(salefileRec0.salesmonth0(monthin).partsoldQut0) + partsoldQty
-            salefileRec0.salesmonth0(0).partcost0 = Val(salefileRec0.salesmonth0(0).partcost0) + (Val(invLinedata0.cost0) * partsoldQty)
-            salefileRec0.salesmonth0(monthin).partcost0 = Val(salefileRec0.salesmonth0(monthin).partcost0) + (Val(invLinedata0.cost0) * partsoldQty)
-            salefileRec0.salesmonth0(0).partsold0 = Val(salefileRec0.salesmonth0(0).partsold0) + (partsold * partsoldQty)
-            salefileRec0.salesmonth0(monthin).partsold0 = Val(salefileRec0.salesmonth0(monthin).partsold0) + (partsold * partsoldQty)
+            salefileRec0.salesmonth0(0).partcost0 = Val(salefileRec0.salesmonth0(0).partcost0) + (Val(invLinedata0.cost0) * Val(invLinedata0.Qty0))
+            salefileRec0.salesmonth0(monthin).partcost0 = Val(salefileRec0.salesmonth0(monthin).partcost0) + (Val(invLinedata0.cost0) * Val(invLinedata0.Qty0))
+            salefileRec0.salesmonth0(0).partsold0 = Val(salefileRec0.salesmonth0(0).partsold0) + (partsold * Val(invLinedata0.Qty0))
+            salefileRec0.salesmonth0(monthin).partsold0 = Val(salefileRec0.salesmonth0(monthin).partsold0) + (partsold * Val(invLinedata0.Qty0))
             salefileRec0.salesmonth0(0).partSoldEx0 = Val(salefileRec0.salesmonth0(0).partSoldEx0) + partsoldEx
             salefileRec0.salesmonth0(monthin).partSoldEx0 = Val(salefileRec0.salesmonth0(monthin).partSoldEx0) + partsoldEx
         Else
             salefileRec0.salesmonth0(0).partsoldQut0 = Val(salefileRec0.salesmonth0(0).partsoldQut0) - partsoldQty
             salefileRec0.salesmonth0(monthin).partsoldQut0 = Val(salefileRec0.salesmonth0(monthin).partsoldQut0) - partsoldQty
-            salefileRec0.salesmonth0(0).partcost0 = Val(salefileRec0.salesmonth0(0).partcost0) - (Val(invLinedata0.cost0) * partsoldQty)
-            salefileRec0.salesmonth0(monthin).partcost0 = Val(salefileRec0.salesmonth0(monthin).partcost0) - (Val(invLinedata0.cost0) * partsoldQty)
-            salefileRec0.salesmonth0(0).partsold0 = Val(salefileRec0.salesmonth0(0).partsold0) - (partsold * partsoldQty)
-            salefileRec0.salesmonth0(monthin).partsold0 = Val(salefileRec0.salesmonth0(monthin).partsold0) - (partsold * partsoldQty)
+            salefileRec0.salesmonth0(0).partcost0 = Val(salefileRec0.salesmonth0(0).partcost0) - (Val(invLinedata0.cost0) * Val(invLinedata0.Qty0))
+            salefileRec0.salesmonth0(monthin).partcost0 = Val(salefileRec0.salesmonth0(monthin).partcost0) - (Val(invLinedata0.cost0) * Val(invLinedata0.Qty0))
+            salefileRec0.salesmonth0(0).partsold0 = Val(salefileRec0.salesmonth0(0).partsold0) - (partsold * Val(invLinedata0.Qty0))
+            salefileRec0.salesmonth0(monthin).partsold0 = Val(salefileRec0.salesmonth0(monthin).partsold0) - (partsold * Val(invLinedata0.Qty0))
             salefileRec0.salesmonth0(0).partSoldEx0 = Val(salefileRec0.salesmonth0(0).partSoldEx0) - partsoldEx
             salefileRec0.salesmonth0(monthin).partSoldEx0 = Val(salefileRec0.salesmonth0(monthin).partSoldEx0) - partsoldEx
         End If
@@ -172,6 +173,7 @@ err1_:
             If ckcount = 6 Then
 
                 If MsgBox(filesalesname & " is " & Err.Description & " - " & Str(Err.Number), CType(MsgBoxStyle.RetryCancel + MsgBoxStyle.SystemModal, MsgBoxStyle), "File locked") = MsgBoxResult.Retry Then
+                    ckcount = 0
                     Resume
                 End If
             Else
