@@ -23,7 +23,7 @@ Partial Module rwmod
         ' reading, sharing ReadWrite so other tills can keep the file open.
         Dim read1 As New IO.FileStream(PointModule.NetPath & openname, IO.FileMode.Open, IO.FileAccess.Read, _
         IO.FileShare.ReadWrite, ln)
-        endi = CInt(Val(read1.Length) / ln)
+        endi = CInt(read1.Length \ ln)
 70:     Dim Inread As New IO.StreamReader(read1)
         ' ReDim clears the arrays, so totals from an earlier load never carry over.
         ReDim DayTakeAy0(endi + 10)
@@ -183,6 +183,7 @@ Partial Module rwmod
             If SaveCount = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo _
                 Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then
+                    SaveCount = 0
                     Resume
                 End If
             Else

@@ -53,7 +53,7 @@ Partial Module rwmod
 
         Dim fs As New System.IO.FileStream(NetPath & openname, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite, ln)
         ' Record count from file size, e.g. a 1500-byte file with ln = 150 gives 10 records.
-        endi = Val(fs.Length) / ln
+        endi = fs.Length \ ln
 
         Dim sr As New System.IO.StreamReader(fs)
 
@@ -116,7 +116,7 @@ FindEmptyLedRec_Error:        'DescriptiON
         End If
 
         Dim fs As New System.IO.FileStream(NetPath & prefix & "invtop.iv4", System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite, IvTopLn)
-        topcount = Val(fs.Length) / IvTopLn
+        topcount = fs.Length \ IvTopLn
         If topcount = 0 Then
             If Not (fs Is Nothing) Then
                 fs.Close()

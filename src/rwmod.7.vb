@@ -31,7 +31,7 @@ Partial Module rwmod
         End If
         fi = Nothing
         FS = New System.IO.FileStream(NetPath & dateMY & "-top" & Till & ".arc", FileMode.Open, FileAccess.Read, FileShare.ReadWrite, postopln)
-        endi = Val(FS.Length) / postopln
+        endi = FS.Length \ postopln
         ' An empty archive exits without clearing toparay0, ivcount or the totals, so earlier
         ' results remain.
         If endi = 0 Then
@@ -181,7 +181,7 @@ Lock:
 
         endi = 1
         FS = New System.IO.FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
-        endi = Val(FS.Length) / ln
+        endi = FS.Length \ ln
         'Read from the file
         fileReader = New System.IO.StreamReader(FS)
         For recnum = 1 To endi

@@ -38,7 +38,7 @@ Partial Module rwmod
 
         endi = 1
         Dim FS As New System.IO.FileStream(NetPath & openname, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, ln)
-        ii = Val(FS.Length) / ln
+        ii = FS.Length \ ln
         ' 500 spare slots beyond the records read leave room to add parts. Index 0 is unused
         ' because records are 1-based.
         ReDim part0(ii + 500), parttemp0(ii + 500)

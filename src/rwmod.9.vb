@@ -41,7 +41,7 @@ Partial Module rwmod
         ' file with other users.
         Dim filestream As New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
 
-        endi = CInt(Val(filestream.Length) / ln)
+        endi = CInt(filestream.Length \ ln)
         Dim sr As StreamReader = New StreamReader(filestream)
         ReDim custaray0(endi + 500)
         ReDim custtemparay0(endi + 500)
@@ -148,7 +148,7 @@ tryagain:
         FileClose(2)
         endi = 1
         Dim filestream As New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
-        endi = CInt(Val(filestream.Length) / ln)
+        endi = CInt(filestream.Length \ ln)
         Dim sr As StreamReader = New StreamReader(filestream)
         ReDim PartBuild0(endi + 100)
         lastbuild = 0
