@@ -86,6 +86,7 @@ FindEmptyLedRec_Error:        'DescriptiON
                 ' MsgBox styles YesNo (4) Or OkCancel (1) add up to RetryCancel (5), which is why
                 ' the result is compared with vbRetry.
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.YesNo Or MsgBoxStyle.OkCancel, "File Locked") = vbRetry Then
+                    g = 0
                     Resume
                 End If
             Else
@@ -304,6 +305,7 @@ LoadinvListFileErr:        'Description
             g = g + 1
             If g = 6 Then
                 If MsgBox("book " & prefix & Str(I) & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.SystemModal Or MsgBoxStyle.YesNo Or MsgBoxStyle.OkCancel, "saveone error") = vbRetry Then
+                    g = 0
                     Resume
                 End If
             Else
