@@ -152,6 +152,9 @@ Lock:
         If FS IsNot Nothing Then : FS.Close() : End If
         MsgBox("The Archive file record " & Str(I) & " Record could not be loaded " & Err.Description)
         endi = 0
+        ivcount = 0
+        arctot = 0 : archpaid = 0 : archNPaid = 0 : archTax = 0 : archcost = 0
+        archCashout = 0 : archCash = 0 : archChq = 0 : archEftpos = 0 : archCards = 0
     End Sub
 
     Public Sub LOADInvDueTotals(ByVal openname As String, ByRef endi As Integer, ByVal ln As Integer)
