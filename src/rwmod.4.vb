@@ -24,7 +24,7 @@ Partial Module rwmod
         Dim read1 As New IO.FileStream(PointModule.NetPath & openname, IO.FileMode.Open, IO.FileAccess.Read, _
         IO.FileShare.ReadWrite, ln)
         endi = CInt(read1.Length \ ln)
-70:     Dim Inread As New IO.StreamReader(read1)
+70:     Dim Inread As New IO.StreamReader(read1, System.Text.Encoding.Default)
         ' ReDim clears the arrays, so totals from an earlier load never carry over.
         ReDim DayTakeAy0(endi + 10)
 80:     ReDim taxontype(8)

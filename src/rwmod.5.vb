@@ -55,7 +55,7 @@ Partial Module rwmod
         ' Record count from file size, e.g. a 1500-byte file with ln = 150 gives 10 records.
         endi = fs.Length \ ln
 
-        Dim sr As New System.IO.StreamReader(fs)
+        Dim sr As New System.IO.StreamReader(fs, System.Text.Encoding.Default)
 
         Dim aline(ln) As Char         ' create array of characters to read into.
 
@@ -131,7 +131,7 @@ FindEmptyLedRec_Error:        'DescriptiON
         FileOpen(1, NetPath & prefix & "invbot.iv4", OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, IvbotLn)
         FileOpen(2, NetPath & prefix & "invbot2.iv4", OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, Ivbot2Ln)
 
-        Dim sr As New System.IO.StreamReader(fs)
+        Dim sr As New System.IO.StreamReader(fs, System.Text.Encoding.Default)
 
         Dim aline(IvTopLn) As Char         ' create array of characters to read into.
         CNT = 0

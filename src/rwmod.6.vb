@@ -44,7 +44,7 @@ Partial Module rwmod
         fih = New FileStream(NetPath & fnam, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
 
         ent = Val(fih.Length()) / ln
-        Dim fin As StreamReader = New StreamReader(fih)
+        Dim fin As StreamReader = New StreamReader(fih, System.Text.Encoding.Default)
         Dim cnt As Integer
 
         found = 0
@@ -143,7 +143,7 @@ lockederror:
         fih = New FileStream(NetPath & fnam, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
 
         endi = Val(fih.Length()) / ln
-        Dim fin As StreamReader = New StreamReader(fih)
+        Dim fin As StreamReader = New StreamReader(fih, System.Text.Encoding.Default)
 
         j = 0
         Dim buffer(ln) As Char
@@ -249,7 +249,7 @@ lockederror:
         fih = New FileStream(NetPath & fnam, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
 
         endi = Val(fih.Length()) / ln
-        Dim fin As StreamReader = New StreamReader(fih)
+        Dim fin As StreamReader = New StreamReader(fih, System.Text.Encoding.Default)
 
         Dim cnt As Integer
         j = 0

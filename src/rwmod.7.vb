@@ -38,7 +38,7 @@ Partial Module rwmod
             If FS IsNot Nothing Then : FS.Close() : End If
             Exit Sub
         End If
-        fileReader = New System.IO.StreamReader(FS)
+        fileReader = New System.IO.StreamReader(FS, System.Text.Encoding.Default)
         ReDim toparay0(endi + 10)
         CNT = 0
         ivcount = 0
@@ -186,7 +186,7 @@ Lock:
         FS = New System.IO.FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
         endi = FS.Length \ ln
         'Read from the file
-        fileReader = New System.IO.StreamReader(FS)
+        fileReader = New System.IO.StreamReader(FS, System.Text.Encoding.Default)
         For recnum = 1 To endi
             fileReader.ReadBlock(CharBuffer, 0, ln)
             s = CharBuffer

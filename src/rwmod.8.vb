@@ -42,7 +42,7 @@ Partial Module rwmod
         ' 500 spare slots beyond the records read leave room to add parts. Index 0 is unused
         ' because records are 1-based.
         ReDim part0(ii + 500), parttemp0(ii + 500)
-        Dim SR As New System.IO.StreamReader(FS)
+        Dim SR As New System.IO.StreamReader(FS, System.Text.Encoding.Default)
         Dim data(ln) As Char
         For i = 1 To ii
             SR.ReadBlock(data, 0, ln)

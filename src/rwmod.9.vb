@@ -149,7 +149,7 @@ tryagain:
         endi = 1
         Dim filestream As New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
         endi = CInt(filestream.Length \ ln)
-        Dim sr As StreamReader = New StreamReader(filestream)
+        Dim sr As StreamReader = New StreamReader(filestream, System.Text.Encoding.Default)
         ReDim PartBuild0(endi + 100)
         lastbuild = 0
         Dim recb(0 To ln) As Char
