@@ -42,7 +42,7 @@ Partial Module rwmod
         Dim filestream As New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
 
         endi = CInt(filestream.Length \ ln)
-        Dim sr As StreamReader = New StreamReader(filestream)
+        Dim sr As StreamReader = New StreamReader(filestream, System.Text.Encoding.Default)
         ReDim custaray0(endi + 500)
         ReDim custtemparay0(endi + 500)
         ' The buffer holds ln + 1 chars, but each read fills only the first ln.
@@ -106,6 +106,7 @@ tryagain:
             cnt = cnt + 1
             If cnt = 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str$(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.SystemModal Or MsgBoxStyle.YesNo, "File locked") = MsgBoxResult.Retry Then
+                    cnt = 0
                     Resume
                 End If
             Else
