@@ -96,6 +96,7 @@ lockederror:
             TotCount = TotCount + 1
             If TotCount = 6 Then
                 If MsgBox(fnam & " is " & Err.Description & " - " & Str(Err.Number), vbRetryCancel + vbDefaultButton1 + vbSystemModal, "File locked") = vbRetry Then
+                    TotCount = 0
                     Resume
                 End If
             Else
@@ -199,6 +200,7 @@ lockederror:
             TotCount = TotCount + 1
             If TotCount = 6 Then
                 If MsgBox(fnam & " is " & Err.Description & " - " & Str(Err.Number), vbRetryCancel + vbDefaultButton1 + vbSystemModal, "File locked") = vbRetry Then
+                    TotCount = 0
                     Resume
                 End If
             Else
@@ -301,6 +303,7 @@ lockederror:
             TotCount = TotCount + 1
             If TotCount = 6 Then
                 If MsgBox(fnam & " is " & Err.Description & " - " & Str(Err.Number), vbRetryCancel + vbDefaultButton1 + vbSystemModal, "File locked") = vbRetry Then
+                    TotCount = 0
                     Resume
                 End If
             Else

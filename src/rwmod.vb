@@ -50,6 +50,7 @@ Recerr:
                 ' YesNo (4) plus OkCancel (1) gives style 5, RetryCancel, so the test against
                 ' Retry can match. Cancel falls through to the failure message.
                 If MsgBox(openname + " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.OkCancel, "File locked") = MsgBoxResult.Retry Then
+                    naxt = 0
                     Resume
                 End If
             Else
@@ -83,6 +84,7 @@ Recerr:
             naxt = naxt + 1
             If naxt = 6 Then
                 If MsgBox(openname + " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.OkCancel, "File locked") = MsgBoxResult.Retry Then
+                    naxt = 0
                     Resume
                 End If
             Else
@@ -123,6 +125,7 @@ Recerr:
             naxt = naxt + 1
             If naxt = 6 Then
                 If MsgBox(openname + " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.OkCancel, "File locked") = MsgBoxResult.Retry Then
+                    naxt = 0
                     Resume
                 End If
             Else
@@ -267,6 +270,7 @@ Recerr:
             naxt = naxt + 1
             If naxt = 6 Then
                 If MsgBox(openname + " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.OkCancel, "File locked") = MsgBoxResult.Retry Then
+                    naxt = 0
                     Resume
                 End If
             Else
@@ -404,6 +408,7 @@ Recerr:
             naxt = naxt + 1
             If naxt = 6 Then
                 If MsgBox(openname + " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.OkCancel, "File locked") = MsgBoxResult.Retry Then
+                    naxt = 0
                     Resume
                 End If
             Else
