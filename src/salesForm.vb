@@ -213,6 +213,7 @@ Public Class salesForm
                             ' copy, so the source list keeps "1 " afterwards.
                             If Val(parch0(I).Qty0) = 0 And Val(parch0(I).Sell0) <> 0 Then
                                 parch0(I).Qty0 = "1 "
+                                temp0(tempENDI).Qty0 = "1 "
                             End If
 
                             sarctot1 = Val(parch0(I).Sell0) * Val(parch0(I).Qty0)
@@ -437,6 +438,7 @@ Public Class salesForm
         subSarctot = 0
         subSarchGP = 0
         subSarchProf = 0
+        Dim profloop As Integer = 0
         ' SelectedIndices start at 0 and temp0 starts at 1, hence I + 1.
         For Each I In salesarch.SelectedIndices
             subSarctot = subSarctot + (Val(temp0(I + 1).Sell0) * Val(temp0(I + 1).Qty0))
@@ -445,11 +447,11 @@ Public Class salesForm
             If subtot <> 0 Then
                 subSarchProf = subSarchProf + ((subtot - Val(temp0(I + 1).cost0)) * Val(temp0(I + 1).Qty0))
                 subSarchGP = subSarchGP + (((subtot - Val(temp0(I + 1).cost0)) / subtot) * 100)
+                profloop = profloop + 1
             End If
         Next I
-        ' Tagged GP is divided by every selected line, including lines whose sell less tax is zero
-        ' and so added nothing.
-        If salesarch.SelectedIndices.Count <> 0 Then subSarchGP = subSarchGP / salesarch.SelectedIndices.Count
+        ' Tagged GP is divided only by the selected lines whose sell less tax is not zero.
+        If profloop <> 0 Then subSarchGP = subSarchGP / profloop
         profLabel.Text = Format(subSarchProf, "currency")
         GpLabel.Text = Format(subSarchGP, "0.00")
         totLabel.Text = Format(subSarctot, "currency")
