@@ -21,7 +21,7 @@ Partial Public Class setupform
             e.WriteLine(Mid(txt, 1, at - 1).PadRight(wd))
             ' Holds at most wd-4 characters so the indent keeps it at width; text beyond that is
             ' dropped.
-            e.WriteLine("    " & Mid(txt & Space(wd - 4), at, wd - 4))
+            e.WriteLine("    " & Mid(txt & Space(wd - 4), If(Mid(txt, at, 1) = " ", at + 1, at), wd - 4))
         Else
             e.WriteLine(Mid(txt & Space(wd), 1, wd))
         End If
