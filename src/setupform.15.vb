@@ -64,7 +64,7 @@ Partial Public Class setupform
     Private Sub InvBookBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles InvBookBox.Leave 'invoice prefix 
     ' Text that is not a run of the listed characters becomes "A". A longer run such as "AB"
     ' passes, and only its first letter is kept below.
-    If InvBookBox.Text = "" Or InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789", InvBookBox.Text) = 0 Then InvBookBox.Text = "A"
+    If InvBookBox.Text = "" Or InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789", UCase(InvBookBox.Text)) = 0 Then InvBookBox.Text = "A"
         'change to upercase only 
     posCompSetup0.ivprefix0 = Chr(Asc(UCase(InvBookBox.Text)))
     Pre = Trim(posCompSetup0.ivprefix0)
