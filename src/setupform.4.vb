@@ -267,7 +267,7 @@ ErrorHandler:
             ' ESC p 0 25 150 pulses drawer pin 0 on for 25 x 2 ms = 50 ms and off for 150 x 2 ms =
             ' 300 ms. The command set comes from the docket printer brand, even on the drawer's
             ' own port.
-            If posCompSetup0.IDocketBrand0 = "0" Or posCompSetup0.IDocketBrand0 = "2" Then SerialPort1.Write(Chr(27) + "p" + Chr(0) + Chr(25) + Chr(150))
+            If posCompSetup0.IDocketBrand0 = "0" Or posCompSetup0.IDocketBrand0 = "2" Then SerialPort1.Write(New Byte() {27, 112, 0, 25, 150}, 0, 5)
             If posCompSetup0.IDocketBrand0 = "1" Then SerialPort1.Write(Chr(7))
             SerialPort1.Close()
             Exit Sub
@@ -301,7 +301,7 @@ ErrorHandler:
             If Mid(posCompSetup0.IDocketPort0, 1, 3) = "COM" And posCompSetup0.IDocketBaud0 <> "V-PORT" Then
                 Call setComPort(posCompSetup0.IDocketPort0, posCompSetup0.IDocketBaud0)
                 SerialPort1.Open()
-                If posCompSetup0.IDocketBrand0 = "0" Or posCompSetup0.IDocketBrand0 = "2" Then SerialPort1.Write(Chr(27) + "p" + Chr(0) + Chr(25) + Chr(150))
+                If posCompSetup0.IDocketBrand0 = "0" Or posCompSetup0.IDocketBrand0 = "2" Then SerialPort1.Write(New Byte() {27, 112, 0, 25, 150}, 0, 5)
                 If posCompSetup0.IDocketBrand0 = "1" Then SerialPort1.Write(Chr(7))
                 SerialPort1.Close()
             End If
@@ -310,6 +310,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler:
         MsgBox("There was an error Openning Draw to " & posCompSetup0.IDrawPort0, MsgBoxStyle.Critical, "Print Error")
+        If Mid(posCompSetup0.IDrawPort0, 1, 3) = "COM" Then SerialPort1.Close()
         If Mid(posCompSetup0.IDocketPort0, 1, 3) = "LPT" Or posCompSetup0.IDocketBaud0 = "V-PORT" Then lptPort1.Close()
         If Mid(posCompSetup0.IDocketPort0, 1, 3) = "COM" And posCompSetup0.IDocketBaud0 <> "V-PORT" Then SerialPort1.Close()
     End Sub
