@@ -217,6 +217,11 @@ Public Class InvoiceTests
                                                                         End Sub)
                                                      Ui.Click(p.catbut)
                                                      p.bankbox.Text = "2"
+                                                     ' More than the invoices' total is refused, and nothing is paid.
+                                                     p.amtbox.Text = "101.00"
+                                                     Raise(p.okbut, "OnClick", EventArgs.Empty, False)
+                                                     Assert.Equal("N", Saved("O", 2).Stat0)
+                                                     p.amtbox.Text = "100.00"
                                                      Raise(p.okbut, "OnClick", EventArgs.Empty, False)
                                                  End Sub)
                               Raise(l.PayBut, "OnClick", EventArgs.Empty, False)
@@ -236,7 +241,7 @@ Public Class InvoiceTests
         Dim line = LedgerLines("O1").Single()
         Assert.Equal("102 02 CHEQUE 00000100.00 202404", line.cat0 & " " & line.BANK0 & " " & Trim(line.chk0) & " " & Trim(line.RecTot0) & " " & line.crdate0)
         Assert.Equal("4", CustomerPoints())
-        Assert.Empty(Ui.Messages)
+        Assert.Equal({"Point:  The Amount is more than the total of the selected Invoices."}, Ui.Messages.Select(Function(m) m.Trim()))
     End Sub
 
     ''' <summary>Messages other than the preview's one-time paper size question.</summary>

@@ -33,6 +33,18 @@ Public Class SaleTests
                    Assert.True(File.Exists(Path.Combine(Till.DataFolder, "Stock" & taxyear & ".Pbs")))
                    loadone("Curbot1.pos", 1, 1, 27, posbotln)
                    Assert.Equal("BOLT10", Trim(posBot0.posItem0(0).partnum0))
+                   ' A pack linked to NUT10 moves ten nuts, and its sales are the pack's price.
+                   Till.AddPart(4, "NUTBOX", "Box of 10 nuts", "5.00", "0")
+                   partrec0.LinkPartrecnum0 = "2" : partrec0.LinkPartQut0 = "10"
+                   saveone("Stock.Pbf", 0, 4, 1, 416)
+                   f.loadparts()
+                   Dim nuts = Sold(2)
+                   loadone("Stock.Pbf", 0, 2, 1, 416)
+                   Dim inStock = CInt(Val(partrec0.Stock0))
+                   Scan("NUTBOX")
+                   Assert.Equal(nuts + 5D, Sold(2))
+                   loadone("Stock.Pbf", 0, 2, 1, 416)
+                   Assert.Equal(inStock - 10, CInt(Val(partrec0.Stock0)))
                    Assert.Empty(Ui.Messages)
                    Ui.Click(f.AbortBut)
                End Sub)
@@ -190,6 +202,16 @@ Public Class SaleTests
                    Ui.Raise(f.QtyBox1, "OnLeave", EventArgs.Empty)
                    Ui.Click(f.editokBut)
                    Assert.Equal(3.85, Val(PosTop0.total0))
+                   ' Behind the edit PIN, a refused PIN leaves the line's unit price as it was.
+                   pinSetup0.pinChange0 = "1234" : posCompSetup0.editPinLock0 = "1"
+                   Ui.Dialogs.Enqueue(Sub(ask As Form)
+                                          CType(ask, PasswordForm).PasswordBox.Text = "1111"
+                                          Ui.Click(CType(ask, PasswordForm).OK_Button)
+                                      End Sub)
+                   Ui.Raise(f.priceBox1, "OnEnter", EventArgs.Empty)
+                   Ui.Raise(f.priceBox1, "OnLeave", EventArgs.Empty)
+                   pinSetup0.pinChange0 = "" : posCompSetup0.editPinLock0 = "0"
+                   Assert.Equal(1.1, Val(posBot0.posItem0(0).Sell0))
                    loadone("Stock.Pbf", 0, 1, 1, 416)
                    Assert.Equal(bolts - 3, CInt(Val(partrec0.Stock0)))
                    Ui.Click(f.listDnBut)
