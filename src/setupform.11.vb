@@ -80,8 +80,8 @@ Partial Public Class setupform
         End If
         e.WriteLine("_".PadRight(colum, "_")) '   Underline
         Call listForm.InvoiceStatus(InTit)
-        ' Rub is not set earlier in this method. Whatever it holds when this line runs is printed
-        ' as the title.
+        ' InvoiceStatus puts the short name in InTit and the full title, such as "Tax Invoice
+        ' Receipt", in Rub.
         e.WriteLine(Rub & " " & IvTopRec0.IPre0 & Trim(IvTopRec0.recordnum0)) ' Invoice no.
         e.WriteLine("_".PadRight(colum, "_")) '   Underline
 
