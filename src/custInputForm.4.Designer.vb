@@ -1,4 +1,0 @@
-Partial Public Class custInputForm
-    Inherits System.Windows.Forms.Form
-
-End Class

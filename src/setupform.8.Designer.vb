@@ -1,4 +1,0 @@
-Partial Class setupform
-    Inherits System.Windows.Forms.Form
-
-End Class
