@@ -90,11 +90,12 @@ err_:
 
 
         partsold = Val(invLinedata0.Sell0)
+        Dim lineQty As Decimal = Val(invLinedata0.Qty0)
 
         Dim partPrft As Decimal = GetTaxF(Val(invLinedata0.cost0), partsold, Val(invLinedata0.tax0), Val(invLinedata0.TaxBeforMarkup0))
-        ' Sell0 and cost0 are per line quantity, so money multiplies by Qty0, not by partsoldQty.
+        ' Sell0 and cost0 are per line quantity, so money multiplies by lineQty, not by partsoldQty.
         ' The result is rounded to between 2 and 4 decimals.
-        partsoldEx = Val(Format((partsold - partPrft) * CDec(Val(invLinedata0.Qty0)), "0.00##"))
+        partsoldEx = Val(Format((partsold - partPrft) * lineQty, "0.00##"))
 
 
         txyear = taxYearF(monthin, yearin)
@@ -119,19 +120,19 @@ err_:
         If AddTo = 0 Then
             salefileRec0.salesmonth0(0).partsoldQut0 = Val(salefileRec0.salesmonth0(0).partsoldQut0) + partsoldQty
             salefileRec0.salesmonth0(monthin).partsoldQut0 = Val(salefileRec0.salesmonth0(monthin).partsoldQut0) + partsoldQty
-            salefileRec0.salesmonth0(0).partcost0 = Val(salefileRec0.salesmonth0(0).partcost0) + (Val(invLinedata0.cost0) * Val(invLinedata0.Qty0))
-            salefileRec0.salesmonth0(monthin).partcost0 = Val(salefileRec0.salesmonth0(monthin).partcost0) + (Val(invLinedata0.cost0) * Val(invLinedata0.Qty0))
-            salefileRec0.salesmonth0(0).partsold0 = Val(salefileRec0.salesmonth0(0).partsold0) + (partsold * Val(invLinedata0.Qty0))
-            salefileRec0.salesmonth0(monthin).partsold0 = Val(salefileRec0.salesmonth0(monthin).partsold0) + (partsold * Val(invLinedata0.Qty0))
+            salefileRec0.salesmonth0(0).partcost0 = Val(salefileRec0.salesmonth0(0).partcost0) + (Val(invLinedata0.cost0) * lineQty)
+            salefileRec0.salesmonth0(monthin).partcost0 = Val(salefileRec0.salesmonth0(monthin).partcost0) + (Val(invLinedata0.cost0) * lineQty)
+            salefileRec0.salesmonth0(0).partsold0 = Val(salefileRec0.salesmonth0(0).partsold0) + (partsold * lineQty)
+            salefileRec0.salesmonth0(monthin).partsold0 = Val(salefileRec0.salesmonth0(monthin).partsold0) + (partsold * lineQty)
             salefileRec0.salesmonth0(0).partSoldEx0 = Val(salefileRec0.salesmonth0(0).partSoldEx0) + partsoldEx
             salefileRec0.salesmonth0(monthin).partSoldEx0 = Val(salefileRec0.salesmonth0(monthin).partSoldEx0) + partsoldEx
         Else
             salefileRec0.salesmonth0(0).partsoldQut0 = Val(salefileRec0.salesmonth0(0).partsoldQut0) - partsoldQty
             salefileRec0.salesmonth0(monthin).partsoldQut0 = Val(salefileRec0.salesmonth0(monthin).partsoldQut0) - partsoldQty
-            salefileRec0.salesmonth0(0).partcost0 = Val(salefileRec0.salesmonth0(0).partcost0) - (Val(invLinedata0.cost0) * Val(invLinedata0.Qty0))
-            salefileRec0.salesmonth0(monthin).partcost0 = Val(salefileRec0.salesmonth0(monthin).partcost0) - (Val(invLinedata0.cost0) * Val(invLinedata0.Qty0))
-            salefileRec0.salesmonth0(0).partsold0 = Val(salefileRec0.salesmonth0(0).partsold0) - (partsold * Val(invLinedata0.Qty0))
-            salefileRec0.salesmonth0(monthin).partsold0 = Val(salefileRec0.salesmonth0(monthin).partsold0) - (partsold * Val(invLinedata0.Qty0))
+            salefileRec0.salesmonth0(0).partcost0 = Val(salefileRec0.salesmonth0(0).partcost0) - (Val(invLinedata0.cost0) * lineQty)
+            salefileRec0.salesmonth0(monthin).partcost0 = Val(salefileRec0.salesmonth0(monthin).partcost0) - (Val(invLinedata0.cost0) * lineQty)
+            salefileRec0.salesmonth0(0).partsold0 = Val(salefileRec0.salesmonth0(0).partsold0) - (partsold * lineQty)
+            salefileRec0.salesmonth0(monthin).partsold0 = Val(salefileRec0.salesmonth0(monthin).partsold0) - (partsold * lineQty)
             salefileRec0.salesmonth0(0).partSoldEx0 = Val(salefileRec0.salesmonth0(0).partSoldEx0) - partsoldEx
             salefileRec0.salesmonth0(monthin).partSoldEx0 = Val(salefileRec0.salesmonth0(monthin).partSoldEx0) - partsoldEx
         End If
