@@ -278,6 +278,7 @@ again:
 
 
         'end of amount for whichcard
+paidinfull:
         If (tendedtot - temptot) > 0.01 And P = 1 Then
             ' The change shown includes any cash-out. Owing 47.50, tendered 60 and cash-out 20
             ' gives 32.50.
@@ -449,12 +450,12 @@ nextamount:
                 tpaid = New Decimal(8) {}
                 GoTo again
             End If
-            ' A lay-by that is now covered in full goes through the paid path as P = 1. Jumping to
-            ' nextamount skips the change and cash-trim steps, which ran earlier while P was 3.
+            ' A lay-by that is now covered in full goes through the paid path as P = 1, from the
+            ' change and cash-trim steps, which did nothing while P was 3.
             If tendedtot >= temptot Then
                 If MsgBox("The Tendered amount makes this Layby Paid in full" & vbCr & "Ok = Now Paid in Full" & vbCr & "Cancel = Redo Wrong Payment ", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Stop Layby is Paid") = MsgBoxResult.Ok Then
                     P = 1
-                    GoTo nextamount
+                    GoTo paidinfull
                 Else
                     tpaid = New Decimal(8) {}
                     GoTo again

@@ -377,8 +377,24 @@ Public Class SaleTests
                    Assert.True(found)
                    Assert.Equal("N", IvTopRec0.Stat0)
                    Assert.Equal(1.1, Val(IvTopRec0.invTotal0))
+                   ' A lay-by paid in full with more cash than is owed gives change and keeps only what was owed.
+                   Scan("BOLT10")
+                   Ui.Click(f.custBut)
+                   f.nameBox.Text = "Mrs Jones"
+                   Ui.Click(f.custdoneBut)
+                   Ui.Dialogs.Enqueue(Sub(u As Form)
+                                          Ui.Click(CType(u, utilform).cashCk) : Ui.Click(CType(u, utilform).layByBut)
+                                      End Sub)
+                   Ui.Dialogs.Enqueue(Sub(u As Form)
+                                          CType(u, utilform).TextBox.Text = "5.00" : Ui.Click(CType(u, utilform).okBut)
+                                      End Sub)
+                   Ui.Click(f.paywizBut)
+                   Assert.Equal("$3.90", f.changeLabel.Text)
+                   Dim last = 0
+                   Loaddaytake("DayTake1.pos", last, DayTakeLn)
+                   Assert.Equal(1.1, Val(DayTakeAy0(last).cash0))
                End Sub)
-        Assert.Empty(Ui.Messages)
+        Assert.Equal({"Stop Layby is Paid: The Tendered amount makes this Layby Paid in full" & vbCr & "Ok = Now Paid in Full" & vbCr & "Cancel = Redo Wrong Payment "}, Ui.Messages)
     End Sub
 
     <Fact>
