@@ -31,7 +31,6 @@ Module Printing
         Dim PrintFontStyle As FontStyle
         Dim myFont As Font
         Dim myBrush As Brush
-        Dim measure As System.Windows.Forms.Control
 
         On Error GoTo oops
         ' Prints text depending on page setup and font selected.
@@ -62,8 +61,9 @@ Module Printing
                 pt.Graphics.DrawString(rub, myFont, myBrush, (x + alinex) - PrintArgs.Graphics.MeasureString(rub, myFont).Width, y + aliney)
                 'Pop Up "Preview" form is used
             Else
-                measure = New System.Windows.Forms.Control()
-                PrintArgs.Graphics.DrawString(rub, myFont, myBrush, (x + alinex) - measure.CreateGraphics.MeasureString(rub, myFont).Width, y + aliney)
+                Using measure As New System.Windows.Forms.Control(), measuring As Graphics = measure.CreateGraphics
+                    PrintArgs.Graphics.DrawString(rub, myFont, myBrush, (x + alinex) - measuring.MeasureString(rub, myFont).Width, y + aliney)
+                End Using
             End If
         End If
         If onPostScript Then PrintArgs.Graphics.Restore(pageState)
@@ -127,13 +127,13 @@ oops:
         If PFontBold Then PrintFontStyle = FontStyle.Bold
         If PFontItalic Then PrintFontStyle = FontStyle.Italic Or PrintFontStyle
         Dim myFont As Font = New Font(PFontName, CSng(PFontSize), PrintFontStyle)
-        Dim measure As System.Windows.Forms.Control
 
         If TypeOf PrintArgs Is PrintPageEventArgs Then
             Return PrintArgs.Graphics.MeasureString(rub, myFont).Width
         Else
-            measure = New System.Windows.Forms.Control()
-            Return measure.CreateGraphics.MeasureString(rub, myFont).Width
+            Using measure As New System.Windows.Forms.Control(), measuring As Graphics = measure.CreateGraphics
+                Return measuring.MeasureString(rub, myFont).Width
+            End Using
         End If
     End Function
 
@@ -218,13 +218,13 @@ oops:
     Public Function TextHeight(ByRef PrintArgs As Object, ByRef rub As String) As Single
 
         Dim myFont As Font = New Font(PFontName, CSng(PFontSize))
-        Dim measure As System.Windows.Forms.Control
 
         If TypeOf PrintArgs Is PrintPageEventArgs Then
             Return PrintArgs.Graphics.MeasureString(rub, myFont).Height
         Else
-            measure = New System.Windows.Forms.Control()
-            Return measure.CreateGraphics.MeasureString(rub, myFont).Height
+            Using measure As New System.Windows.Forms.Control(), measuring As Graphics = measure.CreateGraphics
+                Return measuring.MeasureString(rub, myFont).Height
+            End Using
         End If
     End Function
 
