@@ -296,7 +296,6 @@ paidinfull:
                 tpaid(8) = temptot - (tpaid(7) + tpaid(6) + tpaid(5) + tpaid(4) + tpaid(3) + tpaid(2) + tpaid(1))
             End If
         End If
-nextamount:
         If P = 1 Then
             If whichcard < 1 Then
                 MsgBox("Payment Type was not Selected", MsgBoxStyle.Critical, "Check") : tpaid = New Decimal(8) {} : GoTo again
